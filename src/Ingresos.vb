@@ -108,4 +108,7 @@ Partial Public Class Ingresos
         InitializeComponent()
     End Sub
 
+    Private Sub h(ByVal o As Object)
+    End Sub
+
 End Class

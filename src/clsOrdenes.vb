@@ -325,6 +325,31 @@ Public Class clsOrdenes
         Return dt_resultado
 
     End Function
+    Public Function getDatosEmpresa() As DataTable
+        Dim dt_resultado As New DataTable
+        _query = " select Nombre,Rut,Giro,Direccion,Ciudad,Telefono,RutRemote,condiciones,Email,Logo  from empresa where IDEmpresa=1"
+        Dim da As New SqlCeDataAdapter(_query, oBcn._cnn)
+        Try
+            da.Fill(dt_resultado)
+        Catch ex As Exception
+
+        End Try
+        Return dt_resultado
+    End Function
+    Public Function getPagosxId(ByVal idoperacion As Integer) As DataTable
+        Dim dt_resultado As New DataTable
+        _query = "select opp.ID,opp.CodigoCaja,opp.IDOperacion,opp.IDMedioPago,opp.FechaOperacion,opp.Monto  " & _
+          " FROM    operacion_prenda_pago opp  " & _
+          " where opp.IDOperacion=@idoperacion order by opp.ID"
+        Dim da As New SqlCeDataAdapter(_query, oBcn._cnn)
+        da.SelectCommand.Parameters.AddWithValue("@idoperacion", idoperacion)
+        Try
+            da.Fill(dt_resultado)
+        Catch ex As Exception
+
+        End Try
+        Return dt_resultado
+    End Function
     Public Function getIngresosFiltrocampo(ByVal campo As String, ByVal valor As String, Optional ByVal simb As String = " = ", Optional ByVal orr As String = "") As DataTable
         Dim dt_resultado As New DataTable
 

@@ -1,0 +1,2 @@
+Public Class clsProveedor
+End Class

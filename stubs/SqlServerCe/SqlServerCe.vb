@@ -1,0 +1,125 @@
+' Stand-in for Microsoft SQL Server Compact 4.0 (System.Data.SqlServerCe), which is native Windows code.
+' It keeps the real names and only the members the program calls, hands the work to SQLite through
+' Mono.Data.Sqlite, and turns the SQL Server Compact dialect of the program's SQL into SQLite's.
+Imports System.Data
+Imports System.Text.RegularExpressions
+Imports Mono.Data.Sqlite
+
+Namespace System.Data.SqlServerCe
+
+    Public Class SqlCeConnection
+        Friend ReadOnly Inner As SqliteConnection
+
+        Public Sub New(ByVal connectionString As String)
+            Dim origen As String = Regex.Match(connectionString, "Data Source\s*=\s*([^;]*)", RegexOptions.IgnoreCase).Groups(1).Value.Trim()
+            Inner = New SqliteConnection("Data Source=" & origen.Replace("\"c, IO.Path.DirectorySeparatorChar))
+        End Sub
+
+        Public ReadOnly Property State As ConnectionState
+            Get
+                Return Inner.State
+            End Get
+        End Property
+
+        Public Sub Open()
+            Inner.Open()
+        End Sub
+
+        Public Sub Close()
+            Inner.Close()
+        End Sub
+    End Class
+
+    Public Class SqlCeParameterCollection
+        Friend ReadOnly Items As New List(Of SqliteParameter)
+
+        Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As Common.DbParameter
+            Return Add(New SqliteParameter(parameterName, value))
+        End Function
+
+        Public Function Add(ByVal parameterName As String, ByVal type As SqlDbType) As Common.DbParameter
+            Return Add(New SqliteParameter(parameterName, DbType.String))
+        End Function
+
+        Private Function Add(ByVal p As SqliteParameter) As SqliteParameter
+            Items.Add(p)
+            Return p
+        End Function
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return Items.Count
+            End Get
+        End Property
+    End Class
+
+    Public Class SqlCeCommand
+        Public Property CommandText As String
+        Public Property Connection As SqlCeConnection
+        Public ReadOnly Property Parameters As New SqlCeParameterCollection
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal commandText As String, ByVal connection As SqlCeConnection)
+            Me.CommandText = commandText
+            Me.Connection = connection
+        End Sub
+
+        Friend Function ToSqlite() As SqliteCommand
+            Dim cmd As New SqliteCommand(Translate(CommandText), Connection.Inner)
+            For Each p As SqliteParameter In Parameters.Items
+                cmd.Parameters.Add(p)
+            Next
+            Return cmd
+        End Function
+
+        Public Function ExecuteNonQuery() As Integer
+            If Translate(CommandText).Trim() = "" Then Return 0
+            Using cmd As SqliteCommand = ToSqlite()
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Function
+
+        ''' <summary>SQL Server Compact's dialect, as the program writes it, into SQLite's.</summary>
+        Friend Shared Function Translate(ByVal sql As String) As String
+            Const O As RegexOptions = RegexOptions.IgnoreCase
+            Dim s As String = If(sql, "")
+            ' Settings SQLite has no use for: explicit ids go into an INTEGER PRIMARY KEY as they are,
+            ' and its column types are only affinities.
+            s = Regex.Replace(s, "SET\s+IDENTITY_INSERT[^;]*;?", "", O)
+            Dim reseed As Match = Regex.Match(s, "^\s*ALTER\s+TABLE\s+\[?(\w+)\]?\s+ALTER\s+COLUMN\s+\[?\w+\]?\s+IDENTITY\b", O)
+            If reseed.Success Then Return "DELETE FROM sqlite_sequence WHERE name='" & reseed.Groups(1).Value & "'"
+            If Regex.IsMatch(s, "^\s*ALTER\s+TABLE\s+\S+\s+ALTER\s+COLUMN\b", O) Then Return ""
+            s = Regex.Replace(s, "\bint\s+NOT\s+NULL\s+PRIMARY\s+KEY\s+IDENTITY\s*\(\s*1\s*,\s*1\s*\)", "INTEGER PRIMARY KEY AUTOINCREMENT", O)
+            s = Regex.Replace(s, "\bgetdate\s*\(\s*\)", "(datetime('now','localtime'))", O)
+            s = Regex.Replace(s, "\bCONVERT\s*\(\s*nvarchar\s*\(\s*\d+\s*\)\s*,\s*([\w.\[\]]+)\s*,\s*121\s*\)", "strftime('%Y-%m-%d %H:%M:%f',$1)", O)
+            s = Regex.Replace(s, "\bAS\s+varbinary\s*\(\s*\d+\s*\)", "AS BLOB", O)
+            s = Regex.Replace(s, "\)\s*\+\s*(?=COALESCE\s*\(|')", ")||", O)
+            s = Regex.Replace(s, "\bFROM\s+information_schema\.columns\s+WHERE\s+Table_Name\s*=\s*(@\w+)\s+AND\s+Column_Name\s*=\s*(@\w+)",
+                              "FROM (SELECT m.name AS TABLE_NAME, c.name AS COLUMN_NAME, lower(c.type) AS DATA_TYPE FROM sqlite_master m, pragma_table_info(m.name) c WHERE m.type='table') WHERE TABLE_NAME=$1 COLLATE NOCASE AND COLUMN_NAME=$2 COLLATE NOCASE", O)
+            s = Regex.Replace(s, "\bFROM\s+information_schema\.tables\s+WHERE\s+TABLE_NAME\s*=\s*(@\w+)",
+                              "FROM (SELECT name AS TABLE_NAME FROM sqlite_master WHERE type='table') WHERE TABLE_NAME=$1 COLLATE NOCASE", O)
+            Dim top As Match = Regex.Match(s, "\btop\s*\(\s*(\d+)\s*\)", O)
+            If top.Success Then s = s.Remove(top.Index, top.Length).TrimEnd().TrimEnd(";"c) & " LIMIT " & top.Groups(1).Value
+            Return s
+        End Function
+    End Class
+
+    Public Class SqlCeDataAdapter
+        Public Property SelectCommand As SqlCeCommand
+
+        Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As SqlCeConnection)
+            SelectCommand = New SqlCeCommand(selectCommandText, selectConnection)
+        End Sub
+
+        Public Function Fill(ByVal dataTable As DataTable) As Integer
+            Using cmd As SqliteCommand = SelectCommand.ToSqlite()
+                Using da As New SqliteDataAdapter(cmd)
+                    Return da.Fill(dataTable)
+                End Using
+            End Using
+        End Function
+    End Class
+
+End Namespace
