@@ -39,6 +39,7 @@ Partial Class frmPrincipal
         Me.mnuAcercade = New System.Windows.Forms.ToolStripMenuItem()
         Me.lblNombre = New System.Windows.Forms.Label()
         Me.picbLogo = New System.Windows.Forms.PictureBox()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.picbLogo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -214,4 +215,5 @@ Partial Class frmPrincipal
     Friend WithEvents mnuAcercade As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblNombre As System.Windows.Forms.Label
     Friend WithEvents picbLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
 End Class

@@ -113,5 +113,210 @@ Public Class frmPrincipal
     ''' and "PAGO RESTANTE", the garment labels for "FAMILIAS".
     ''' </summary>
     Public Sub imprimir(ByVal impresora As Integer, ByVal idoperacion As String, ByVal frm As Form, ByVal copias As Integer, ByVal concepto As String, ByVal monto As Double, ByVal fecha As String, ByVal hora As String, ByVal imprimeterminos As Boolean)
+        If copias < 1 Then Exit Sub
+        Try
+            Dim pags = paginasImpresion(idoperacion, concepto, monto, fecha, hora, imprimeterminos)
+            If pags.Count = 0 Then Exit Sub
+            PrintDocument1.PrinterSettings.PrinterName = If(impresora = 2, NOMBREIMPRESORA2, NOMBREIMPRESORA1)
+            If Not PrintDocument1.PrinterSettings.IsValid Then
+                MessageBox.Show(frm, "No se encuentra la impresora " & PrintDocument1.PrinterSettings.PrinterName, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            anchoPapel = Val(If(impresora = 2, ANCHOPAPEL2, ANCHOPAPEL1))
+            If anchoPapel <= 0 Then anchoPapel = 320
+            ' The page is as tall as the tallest page drawn at 100 dpi (hundredths of an inch, the
+            ' printer's unit) plus the end-of-paper space.
+            Dim alto As Single = 0
+            Using bmp As New Bitmap(1, 1)
+                bmp.SetResolution(100, 100)
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    For Each p In pags
+                        alto = Math.Max(alto, dibujaPagina(g, p, anchoPapel))
+                    Next
+                End Using
+            End Using
+            PrintDocument1.DefaultPageSettings.PaperSize = New Printing.PaperSize("Ticket", anchoPapel, alto + Val(If(impresora = 2, ALTOPAPEL2, ALTOPAPEL1)))
+            PrintDocument1.DefaultPageSettings.Margins = New Printing.Margins(0, 0, 0, 0)
+            paginas = New List(Of List(Of LineaImpresion))
+            For i = 1 To copias
+                paginas.AddRange(pags)
+            Next
+            paginaActual = 0
+            PrintDocument1.Print()
+        Catch ex As Exception
+            MessageBox.Show(frm, "Error al imprimir: " & ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
+
+    Private paginas As List(Of List(Of LineaImpresion))
+    Private paginaActual As Integer
+    Private anchoPapel As Integer
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        dibujaPagina(e.Graphics, paginas(paginaActual), anchoPapel)
+        paginaActual += 1
+        e.HasMorePages = paginaActual < paginas.Count
+    End Sub
+
+    ''' <summary>
+    ''' One printed line. Estilo: "T" title (bold, centred), "C" centred, "N" bold, "" plain, "LOGO" the
+    ''' LOGONEGOCIO picture, "BARRA" Texto as a Code 39 barcode. Importe is drawn on the right.
+    ''' </summary>
+    Public Class LineaImpresion
+        Public Estilo, Texto, Importe As String
+    End Class
+
+    Private Sub agrega(ByVal lineas As List(Of LineaImpresion), ByVal estilo As String, ByVal texto As String, Optional ByVal importe As String = "")
+        lineas.Add(New LineaImpresion With {.Estilo = estilo, .Texto = texto, .Importe = importe})
+    End Sub
+
+    Private Function importe(ByVal valor As Object) As String
+        Return (SIMBOLOM & " " & frmListaIngresos.puntos(valor.ToString, 0)).Trim
+    End Function
+
+    ''' <summary>
+    ''' The pages of one copy: the order ticket (one page), or for "FAMILIAS" one label per family
+    ''' and group of the order (getTotalFamiliasIngresoxId; Total counts its detail lines).
+    ''' </summary>
+    Public Function paginasImpresion(ByVal idoperacion As String, ByVal concepto As String, ByVal monto As Double, ByVal fecha As String, ByVal hora As String, ByVal imprimeterminos As Boolean) As List(Of List(Of LineaImpresion))
+        Dim objOrden As New clsOrdenes
+        Dim pags As New List(Of List(Of LineaImpresion))
+        Dim dt As DataTable = objOrden.getIngresosxId(idoperacion)
+        If dt.Rows.Count = 0 Then Return pags
+        Dim op As DataRow = dt.Rows(0)
+        Dim entrega As String = If(IsDBNull(op("FechaEntrega")), "", Format(op("FechaEntrega"), "dd-MM-yyyy HH:mm"))
+        Dim l As List(Of LineaImpresion)
+        If concepto = "FAMILIAS" Then
+            For Each fam As DataRow In objOrden.getTotalFamiliasIngresoxId(idoperacion).Rows
+                l = New List(Of LineaImpresion)
+                agrega(l, "T", "ORDEN Nº " & idoperacion)
+                agrega(l, "", op("Cliente").ToString)
+                agrega(l, "N", dt.Select("IDCategoria = " & fam("IDCategoria"))(0)("Categoria").ToString.ToUpper, fam("Total").ToString)
+                agrega(l, "", "Entrega: " & entrega)
+                pags.Add(l)
+            Next
+            Return pags
+        End If
+
+        l = New List(Of LineaImpresion)
+        If IMPLOGO And LOGONEGOCIO <> "" AndAlso IO.File.Exists(LOGONEGOCIO) Then agrega(l, "LOGO", "")
+        agrega(l, "T", NOMBRENEGOCIO)
+        For Each dato As String In {RUTNEGOCIO, GIRONEGOCIO, DIRECCIONNEGOCIO, CIUDADNEGOCIO, TELEFONONEGOCIO, EMAILNEGOCIO, NOMBRELOCAL}
+            If dato <> "" Then agrega(l, "C", dato)
+        Next
+        agrega(l, "T", "ORDEN Nº " & idoperacion)
+        If IMPCODIGOBARRA Then agrega(l, "BARRA", "N" & idoperacion & "G")
+        agrega(l, "", "Fecha: " & If(fecha <> "", fecha & hora, Now.ToString("dd-MM-yyyy HH:mm:ss")))
+        agrega(l, "", "Atiende: " & op("Atiende").ToString)
+        agrega(l, "", "Cliente: " & op("Cliente").ToString)
+        agrega(l, "", "Fono: " & op("Fno. Cliente").ToString)
+        If (op("TICKET") & op("TICKET2")).ToString <> "" Then agrega(l, "", "Ticket: " & (op("TICKET") & " " & op("TICKET2")).ToString.Trim)
+        agrega(l, "", "Entrega: " & entrega)
+        If op("Comentario").ToString <> "" Then agrega(l, "", op("Comentario").ToString)
+        agrega(l, "", " ")
+
+        ' Body as frmListaIngresos.getRows counts it: family heading, group heading and comment,
+        ' then each line with its own comment.
+        Dim familia As String = Nothing, grupo As String = Nothing
+        For Each r As DataRow In dt.Rows
+            If r("Categoria").ToString.ToUpper <> familia Then
+                familia = r("Categoria").ToString.ToUpper
+                agrega(l, "N", familia)
+            End If
+            If r("Grupo").ToString <> grupo Then
+                grupo = r("Grupo").ToString
+                agrega(l, "", r("Subcategoria").ToString.ToUpper)
+                Dim comentario As String = objOrden.getComentarioGrupo(idoperacion, r("Grupo"))
+                If comentario <> "" Then agrega(l, "", comentario)
+            End If
+            agrega(l, "", r("Cantidad") & r("Unidad").ToString & " x " & r("Producto").ToString, importe(r("Subtotal")))
+            If r("Comentario2").ToString <> "" Then agrega(l, "", "  " & r("Comentario2").ToString)
+        Next
+
+        agrega(l, "", " ")
+        Dim descuento As Double = If(IsDBNull(op("Descuento %")), 0, op("Descuento %"))
+        If descuento > 0 Then
+            agrega(l, "", "Subtotal", importe(op("TotalSDcto")))
+            agrega(l, "", "Descuento " & descuento & "%", importe(op("TotalSDcto") - op("Total")))
+        End If
+        agrega(l, "N", "TOTAL", importe(op("Total")))
+        If concepto = "ABONO" Or concepto = "PAGO RESTANTE" Then
+            ' ABONO: monto is the deposit; PAGO RESTANTE: monto is what was left after op.Abono.
+            Dim abonoPrevio As Double = If(concepto = "PAGO RESTANTE" And Not IsDBNull(op("Abono")), op("Abono"), 0)
+            agrega(l, "", "Pagado", importe(monto))
+            agrega(l, "", "Saldo", importe(op("Total") - abonoPrevio - monto))
+        End If
+        Dim medios As New List(Of String)
+        For Each mp As DataRow In objOrden.getMediosPagoOrden(idoperacion).Rows
+            If Not medios.Contains(mp("MedioPago").ToString) Then medios.Add(mp("MedioPago").ToString)
+        Next
+        If medios.Count > 0 Then agrega(l, "", "Medio de pago: " & String.Join(", ", medios))
+        If imprimeterminos And CONDICIONESNEGOCIO <> "" Then
+            agrega(l, "", " ")
+            agrega(l, "C", CONDICIONESNEGOCIO)
+        End If
+        pags.Add(l)
+        Return pags
+    End Function
+
+    ''' <summary>
+    ''' Draws the lines from the top of a page ancho hundredths of an inch wide and returns the height
+    ''' used. Long texts wrap.
+    ''' </summary>
+    Public Function dibujaPagina(ByVal g As Graphics, ByVal lineas As List(Of LineaImpresion), ByVal ancho As Single) As Single
+        Dim y As Single = 5
+        Dim w As Single = ancho - 10
+        Using normal As New Font("Arial", 8), negrita As New Font("Arial", 8, FontStyle.Bold), titulo As New Font("Arial", 10, FontStyle.Bold)
+            For Each l In lineas
+                If l.Estilo = "LOGO" Then
+                    Using img As Image = Image.FromFile(LOGONEGOCIO)
+                        Dim h As Single = w / 2 * img.Height / img.Width
+                        g.DrawImage(img, 5 + w / 4, y, w / 2, h)
+                        y += h + 3
+                    End Using
+                ElseIf l.Estilo = "BARRA" Then
+                    y += dibujaCodigoBarras(g, l.Texto, y, w, normal)
+                Else
+                    Dim f As Font = If(l.Estilo = "T", titulo, If(l.Estilo = "N", negrita, normal))
+                    Dim formato As New StringFormat With {.Alignment = If(l.Estilo = "T" Or l.Estilo = "C", StringAlignment.Center, StringAlignment.Near)}
+                    Dim anchoImporte As Single = 0
+                    If l.Importe <> "" Then
+                        anchoImporte = g.MeasureString(l.Importe, f).Width
+                        g.DrawString(l.Importe, f, Brushes.Black, 5 + w - anchoImporte, y)
+                    End If
+                    Dim area As New SizeF(w - anchoImporte, 10000)
+                    g.DrawString(l.Texto, f, Brushes.Black, New RectangleF(New PointF(5, y), area), formato)
+                    y += g.MeasureString(l.Texto, f, area, formato).Height
+                End If
+            Next
+        End Using
+        Return y + 5
+    End Function
+
+    ''' <summary>Code 39 patterns (bar, space, bar, ...; 1 = wide) of the characters of "N&lt;id&gt;G".</summary>
+    Private Shared ReadOnly code39 As New Dictionary(Of Char, String) From {
+        {"0"c, "000110100"}, {"1"c, "100100001"}, {"2"c, "001100001"}, {"3"c, "101100000"}, {"4"c, "000110001"},
+        {"5"c, "100110000"}, {"6"c, "001110000"}, {"7"c, "000100101"}, {"8"c, "100100100"}, {"9"c, "001100100"},
+        {"N"c, "000010011"}, {"G"c, "000001101"}, {"*"c, "010010100"}}
+
+    ''' <summary>Draws codigo as a Code 39 barcode with its text under it; returns the height used.</summary>
+    Private Function dibujaCodigoBarras(ByVal g As Graphics, ByVal codigo As String, ByVal y As Single, ByVal ancho As Single, ByVal fuente As Font) As Single
+        Dim barras As String = ""
+        For Each c As Char In "*" & codigo & "*"
+            barras &= code39(c) & "0"
+        Next
+        Dim modulos As Integer = 0
+        For Each b As Char In barras
+            modulos += If(b = "1"c, 3, 1)
+        Next
+        Dim modulo As Single = Math.Min(2, ancho / modulos)
+        Dim x As Single = 5 + (ancho - modulos * modulo) / 2
+        For i = 0 To barras.Length - 1
+            Dim anchoBarra As Single = If(barras(i) = "1"c, 3, 1) * modulo
+            If i Mod 2 = 0 Then g.FillRectangle(Brushes.Black, x, y, anchoBarra, 40)
+            x += anchoBarra
+        Next
+        g.DrawString(codigo, fuente, Brushes.Black, New RectangleF(5, y + 42, ancho, 20), New StringFormat With {.Alignment = StringAlignment.Center})
+        Return 42 + g.MeasureString(codigo, fuente).Height
+    End Function
 End Class
