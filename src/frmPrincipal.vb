@@ -117,11 +117,12 @@ Public Class frmPrincipal
         Try
             Dim pags = paginasImpresion(idoperacion, concepto, monto, fecha, hora, imprimeterminos)
             If pags.Count = 0 Then Exit Sub
-            PrintDocument1.PrinterSettings.PrinterName = If(impresora = 2, NOMBREIMPRESORA2, NOMBREIMPRESORA1)
-            If Not PrintDocument1.PrinterSettings.IsValid Then
-                MessageBox.Show(frm, "No se encuentra la impresora " & PrintDocument1.PrinterSettings.PrinterName, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim nombre As String = If(impresora = 2, NOMBREIMPRESORA2, NOMBREIMPRESORA1)
+            If Not Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains(nombre) Then
+                MessageBox.Show(frm, "No se encuentra la impresora " & nombre, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
+            PrintDocument1.PrinterSettings.PrinterName = nombre
             anchoPapel = Val(If(impresora = 2, ANCHOPAPEL2, ANCHOPAPEL1))
             If anchoPapel <= 0 Then anchoPapel = 320
             ' The page is as tall as the tallest page drawn at 100 dpi (hundredths of an inch, the
@@ -142,6 +143,7 @@ Public Class frmPrincipal
                 paginas.AddRange(pags)
             Next
             paginaActual = 0
+            PrintDocument1.DocumentName = concepto & " " & idoperacion
             PrintDocument1.Print()
         Catch ex As Exception
             MessageBox.Show(frm, "Error al imprimir: " & ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -153,7 +155,9 @@ Public Class frmPrincipal
     Private anchoPapel As Integer
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        dibujaPagina(e.Graphics, paginas(paginaActual), anchoPapel)
+        ' A printer page is in hundredths of an inch, but Mono places and sizes its text as if they
+        ' were points (1/72 inch).
+        dibujaPagina(e.Graphics, paginas(paginaActual), anchoPapel, If(Type.GetType("Mono.Runtime") Is Nothing, 1, 0.72))
         paginaActual += 1
         e.HasMorePages = paginaActual < paginas.Count
     End Sub
@@ -261,9 +265,9 @@ Public Class frmPrincipal
 
     ''' <summary>
     ''' Draws the lines from the top of a page ancho hundredths of an inch wide and returns the height
-    ''' used. Long texts wrap.
+    ''' used, in hundredths of an inch. Text is drawn scaled by k. Long texts wrap.
     ''' </summary>
-    Public Function dibujaPagina(ByVal g As Graphics, ByVal lineas As List(Of LineaImpresion), ByVal ancho As Single) As Single
+    Public Function dibujaPagina(ByVal g As Graphics, ByVal lineas As List(Of LineaImpresion), ByVal ancho As Single, Optional ByVal k As Single = 1) As Single
         Dim y As Single = 5
         Dim w As Single = ancho - 10
         Using normal As New Font("Arial", 8), negrita As New Font("Arial", 8, FontStyle.Bold), titulo As New Font("Arial", 10, FontStyle.Bold)
@@ -274,20 +278,23 @@ Public Class frmPrincipal
                         g.DrawImage(img, 5 + w / 4, y, w / 2, h)
                         y += h + 3
                     End Using
-                ElseIf l.Estilo = "BARRA" Then
-                    y += dibujaCodigoBarras(g, l.Texto, y, w, normal)
-                Else
-                    Dim f As Font = If(l.Estilo = "T", titulo, If(l.Estilo = "N", negrita, normal))
-                    Dim formato As New StringFormat With {.Alignment = If(l.Estilo = "T" Or l.Estilo = "C", StringAlignment.Center, StringAlignment.Near)}
-                    Dim anchoImporte As Single = 0
-                    If l.Importe <> "" Then
-                        anchoImporte = g.MeasureString(l.Importe, f).Width
-                        g.DrawString(l.Importe, f, Brushes.Black, 5 + w - anchoImporte, y)
-                    End If
-                    Dim area As New SizeF(w - anchoImporte, 10000)
-                    g.DrawString(l.Texto, f, Brushes.Black, New RectangleF(New PointF(5, y), area), formato)
-                    y += g.MeasureString(l.Texto, f, area, formato).Height
+                    Continue For
                 End If
+                Dim f As Font = If(l.Estilo = "T", titulo, If(l.Estilo = "N", negrita, normal))
+                Dim formato As New StringFormat With {.Alignment = If(l.Estilo = "" Or l.Estilo = "N", StringAlignment.Near, StringAlignment.Center)}
+                If l.Estilo = "BARRA" Then
+                    dibujaCodigoBarras(g, l.Texto, y, w)
+                    y += 42
+                End If
+                Dim anchoImporte As Single = If(l.Importe <> "", g.MeasureString(l.Importe, f).Width, 0)
+                Dim area As New SizeF(w - anchoImporte, 10000)
+                Dim alto As Single = g.MeasureString(l.Texto, f, area, formato).Height
+                Dim estado = g.Save()
+                g.ScaleTransform(k, k)
+                If l.Importe <> "" Then g.DrawString(l.Importe, f, Brushes.Black, 5 + w - anchoImporte, y)
+                g.DrawString(l.Texto, f, Brushes.Black, New RectangleF(New PointF(5, y), area), formato)
+                g.Restore(estado)
+                y += alto
             Next
         End Using
         Return y + 5
@@ -299,8 +306,8 @@ Public Class frmPrincipal
         {"5"c, "100110000"}, {"6"c, "001110000"}, {"7"c, "000100101"}, {"8"c, "100100100"}, {"9"c, "001100100"},
         {"N"c, "000010011"}, {"G"c, "000001101"}, {"*"c, "010010100"}}
 
-    ''' <summary>Draws codigo as a Code 39 barcode with its text under it; returns the height used.</summary>
-    Private Function dibujaCodigoBarras(ByVal g As Graphics, ByVal codigo As String, ByVal y As Single, ByVal ancho As Single, ByVal fuente As Font) As Single
+    ''' <summary>Draws codigo as Code 39 bars 0.4 inch tall, centred in ancho.</summary>
+    Private Sub dibujaCodigoBarras(ByVal g As Graphics, ByVal codigo As String, ByVal y As Single, ByVal ancho As Single)
         Dim barras As String = ""
         For Each c As Char In "*" & codigo & "*"
             barras &= code39(c) & "0"
@@ -316,7 +323,5 @@ Public Class frmPrincipal
             If i Mod 2 = 0 Then g.FillRectangle(Brushes.Black, x, y, anchoBarra, 40)
             x += anchoBarra
         Next
-        g.DrawString(codigo, fuente, Brushes.Black, New RectangleF(5, y + 42, ancho, 20), New StringFormat With {.Alignment = StringAlignment.Center})
-        Return 42 + g.MeasureString(codigo, fuente).Height
-    End Function
+    End Sub
 End Class
