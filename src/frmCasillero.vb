@@ -166,7 +166,7 @@ Public Class frmCasillero
             Else
                 chkactivo.Checked = False
             End If
-            cboClasificacion.SelectedValue = dtCasillero.Rows(0).Item(" IDCategoriaCasillero")
+            cboClasificacion.SelectedValue = dtCasillero.Rows(0).Item("IDCategoriaCasillero")
             desabilitaCajas()
             btnGuardar.Enabled = False
             btnModificar.Enabled = True

@@ -209,7 +209,7 @@ Public Class frmConfiguracion
             PORTEMAIL = txtPort.Text
             ENCRIPTEMAIL = cboEncriptacion.Text
 
-            objGeneral.updateDatosConfiguracion(8, "Envia Email cliente", 1, sensin)
+            objGeneral.updateDatosConfiguracion(8, "Envia Email cliente", sensin, "")
             objGeneral.updateDatosConfiguracion(6, txtwsp.Text, txtemail.Text, txtPassword.Text)
             objGeneral.updateDatosConfiguracion(9, txtServerSmpt.Text, txtPort.Text, cboEncriptacion.Text)
             MessageBox.Show("Configuración email guardada correctamente", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -21,7 +21,7 @@ Public Class frmRespaldo
         ' The path box is disabled, so it only gets a value from the folder dialog.
         If Not txtRutaRespalda.Text = "" Then
 
-            Dim sArchivoAcopiar As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Renvano\bdpventlavan.sdf"
+            Dim sArchivoAcopiar As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Solfeno\bdpventlavan.sdf"
             ' The name carries the time to the second as day-month-year-hour-minute-second, so
             ' each backup in the same folder gets its own file.
             Dim sRutaAcopiarA As String = txtRutaRespalda.Text & "\Respaldo" & DateTime.Now.ToString("dd-MM-yyyy-HH-mm-ss") & ".sdf"
@@ -46,7 +46,7 @@ Public Class frmRespaldo
         Dim v_bandera As Boolean = False
         ' The chosen backup is copied to this separate Tmp file, never over bdpventlavan.sdf
         ' itself.
-        Dim f_destino As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Renvano\bdpventlavan2Tmp.sdf"
+        Dim f_destino As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Solfeno\bdpventlavanTmp.sdf"
         Dim f_origen As String = txtRutaImporta.Text
         Dim SCon As SqlCeConnection
         Dim Adapta As SqlCeDataAdapter

@@ -108,7 +108,9 @@ Public Class frmSeleccionarCasillero
             MessageBox.Show("Error interno al modificar casillero", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' The order detail is reloaded only when the update succeeds; the form closes in
-            ' either case.
+            ' either case. The locker is then occupied by that order.
+            objGeneral.addCasilleroOperacion(array(0), lblIDOperacionPrenda.Text)
+            objGeneral.cambiaEstadoCasillero(array(0), 2)
             frmListaIngresos.cargaDetalle(lblIDOperacionPrenda.Text)
         End If
 

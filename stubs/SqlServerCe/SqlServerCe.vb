@@ -100,6 +100,10 @@ Namespace System.Data.SqlServerCe
                               "FROM (SELECT m.name AS TABLE_NAME, c.name AS COLUMN_NAME, lower(c.type) AS DATA_TYPE FROM sqlite_master m, pragma_table_info(m.name) c WHERE m.type='table') WHERE TABLE_NAME=$1 COLLATE NOCASE AND COLUMN_NAME=$2 COLLATE NOCASE", O)
             s = Regex.Replace(s, "\bFROM\s+information_schema\.tables\s+WHERE\s+TABLE_NAME\s*=\s*(@\w+)",
                               "FROM (SELECT name AS TABLE_NAME FROM sqlite_master WHERE type='table') WHERE TABLE_NAME=$1 COLLATE NOCASE", O)
+            ' SQL Server resolves a bare ORDER BY name against the select list first; SQLite needs it qualified.
+            Dim orden As Match = Regex.Match(s, "\border\s+by\s+(\w+)\b(?!\s*\.)", O)
+            Dim columna As Match = Regex.Match(s.Substring(0, Math.Max(0, orden.Index)), "\b\w+\." & orden.Groups(1).Value & "\b", O)
+            If orden.Success AndAlso columna.Success Then s = s.Remove(orden.Groups(1).Index, orden.Groups(1).Length).Insert(orden.Groups(1).Index, columna.Value)
             Dim top As Match = Regex.Match(s, "\btop\s*\(\s*(\d+)\s*\)", O)
             If top.Success Then s = s.Remove(top.Index, top.Length).TrimEnd().TrimEnd(";"c) & " LIMIT " & top.Groups(1).Value
             Return s
@@ -113,12 +117,23 @@ Namespace System.Data.SqlServerCe
             SelectCommand = New SqlCeCommand(selectCommandText, selectConnection)
         End Sub
 
+        ''' <summary>Fills the table; whole numbers come as Integer, as SQL Server Compact's int does, not as SQLite's Long.</summary>
         Public Function Fill(ByVal dataTable As DataTable) As Integer
+            Dim leido As New DataTable
             Using cmd As SqliteCommand = SelectCommand.ToSqlite()
                 Using da As New SqliteDataAdapter(cmd)
-                    Return da.Fill(dataTable)
+                    da.Fill(leido)
                 End Using
             End Using
+            For Each col As DataColumn In leido.Columns
+                If Not dataTable.Columns.Contains(col.ColumnName) Then
+                    dataTable.Columns.Add(col.ColumnName, If(col.DataType Is GetType(Long), GetType(Integer), col.DataType))
+                End If
+            Next
+            For Each fila As DataRow In leido.Rows
+                dataTable.Rows.Add(fila.ItemArray)
+            Next
+            Return leido.Rows.Count
         End Function
     End Class
 
