@@ -579,7 +579,7 @@ Public Class clsGeneral
                     datain = datain.Replace("{califica}", califica)
                     datain = datain.Replace("{final}", "LAVANDERIA MODELO")
                 End If
-                Dim request As WebRequest = WebRequest.Create(New Uri("http://203.0.113.10:3600/api/v1/send-email"))
+                Dim request As WebRequest = WebRequest.Create(New Uri(My.Settings.UrlEmail))
                 Dim data As String = "{""smtp_host"":""" & server & """,""smpt_port"":""" & port & """,""smtp_user"":""" & us & """,""smtp_pass"":""" & pass & """,""name_from"":""" & ModuleGeneral.NOMBRENEGOCIO & """,""temp_email"":""" & EncodeStrToBase64(datain) & """,""email_to"":""" & para & """,""subject"":""" & asunto & """,""file_b64"":""" & filebase64 & """}"
                 Dim uri_b64 As String = EncodeStrToBase64(data)
                 Dim dataJson As String = "{""data"":""" & uri_b64 & """}"
