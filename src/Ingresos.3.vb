@@ -493,7 +493,7 @@ Partial Public Class Ingresos
 
     End Sub
 
-    Private Sub dgvOrdenes_CellPainting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
+    Private Sub dgvOrdenes_CellPainting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles dgvOrdenes.CellPainting
         If (((e.ColumnIndex = 1) Or (e.ColumnIndex = 2) _
           Or (e.ColumnIndex = 3) Or (e.ColumnIndex = 4)) _
          And Not IsDBNull(dgvOrdenes) _
