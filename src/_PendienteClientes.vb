@@ -1,4 +1,0 @@
-' TEMPORARY placeholder until frmClientes lands. Deleted then.
-Public Class frmClientes
-    Inherits Form
-End Class
