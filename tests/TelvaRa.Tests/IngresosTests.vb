@@ -1,0 +1,69 @@
+''' <summary>Order intake: products picked on the screen, a kg line, a group note, the customer and a deposit.</summary>
+Public Class IngresosTests
+    Private Shared Sub Productos(ByVal cuantos As Integer)
+        Consulta("insert into categoria_producto(Descripcion) values('Lavado')")
+        Consulta("insert into subcategoria_producto(IDCategoria,Descripcion) values(1,'Camisas')")
+        Consulta("insert into productos(Nombre,IDSubCategoria,Valor,Estado,Unidad) values('Camisa',1,1500,1,'u'),('Ropa por kilo',1,2000,1,'kg')")
+        For i As Integer = 3 To cuantos
+            Consulta("insert into productos(Nombre,IDSubCategoria,Valor,Estado) values('Prenda " & i & "',1,100,1)")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub OrdenConKiloNotaYAbonoQuedaGuardada()
+        Nueva()
+        IDUSUARIO = 1
+        IDPERFIL = 1
+        Dim gen As New clsGeneral
+        CODIGOCAJAOPERACION = gen.getUltimoIDCajaOperacion()
+        Assert.True(gen.abreCaja("getdate()", ""))
+        Productos(2)
+        Dim f As New Ingresos
+        f.Show()
+        CType(f.TabControlFamilia.SelectedTab.Controls.Find("1", True).Single(), Button).PerformClick()
+        CType(f.pnlProd.Controls.Find("1", True).Single(), Button).PerformClick()
+        CType(f.pnlProd.Controls.Find("2", True).Single(), Button).PerformClick()
+        Dim cantidad As frmCantidad = FormFunctions.GetFormByName(f.Name & "Cant")
+        cantidad.txtCantidad.Text = "1,5"
+        cantidad.btnAceptar.PerformClick()
+        Assert.Equal("4500", f.txtTotal.Text)
+        Dim nota As New frmComentarioPrenda
+        nota.Show()
+        nota.frmFrom = f
+        nota.lblidx.Text = "0"
+        nota.txtComentario.Text = "Sin almidón"
+        nota.btnGuardar.PerformClick()
+        f.txtNombre.Text = "Ana"
+        f.txtTelefono.Text = "912345678"
+        f.txtIdentificacion.Text = "ana@correo.cl"
+        Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+        f.btnEfectivo.PerformClick()
+        f.CheckBox1.Checked = True
+        f.txtTotalAbono.Text = "2000"
+        Assert.Contains("Ingreso correcto", ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
+        f.Close()
+        Dim op = Consulta("select Total,Abono,Saldo,FechaPago,IDCliente from operacion_prenda").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({4500.0, 2000.0, 2500.0}, {CDbl(op("Total")), CDbl(op("Abono")), CDbl(op("Saldo"))})
+        Assert.True(IsDBNull(op("FechaPago")))
+        Assert.Equal("Ana", Consulta("select Nombre from clientes where IDCliente=" & op("IDCliente")).Rows(0)(0))
+        Dim lineas = Consulta("select IDProducto,Cantidad,Unidad,Subtotal,Grupo from operacion_prenda_detalle order by IDProducto").Rows
+        Assert.Equal(2, lineas.Count)
+        Assert.Equal(1.5, CDbl(lineas(1)("Cantidad")))
+        Assert.Equal("kg", lineas(1)("Unidad"))
+        Assert.Equal(3000.0, CDbl(lineas(1)("Subtotal")))
+        Assert.Equal("Sin almidón", Consulta("select Comentario from grupo_comentario where Grupo=" & lineas(0)("Grupo")).Rows(0)(0))
+        Dim pago = Consulta("select Monto,IDMedioPago from operacion_prenda_pago").Rows.Cast(Of DataRow).Single()
+        Assert.Equal(2000.0, CDbl(pago("Monto")))
+        Assert.Equal(1, CInt(pago("IDMedioPago")))
+    End Sub
+
+    <Fact>
+    Public Sub DemoConMasDeDiezProductosNoArmaLaPantalla()
+        Nueva()
+        Productos(11)
+        Dim f As New Ingresos
+        Assert.Contains("Versión de prueba no permite mas de 10 productos", ConMensajes(Sub() f.Show()).Single())
+        Assert.Equal(0, f.TabControlFamilia.TabPages.Count)
+        f.Close()
+    End Sub
+End Class
