@@ -30,12 +30,12 @@ Public Class frmImpresora
         ' Only the widths 200, 320 and 420 select a combo entry; any other stored width leaves the
         ' combo blank. Setting SelectedIndex raises SelectedIndexChanged, which writes the same
         ' width back.
-        If anchopapel = 200 Then
+        If anchopapel = "200" Then
             cboDefinido.SelectedIndex = 0
 
-        ElseIf anchopapel = 320 Then
+        ElseIf anchopapel = "320" Then
             cboDefinido.SelectedIndex = 1
-        ElseIf anchopapel = 420 Then
+        ElseIf anchopapel = "420" Then
             cboDefinido.SelectedIndex = 2
         End If
 

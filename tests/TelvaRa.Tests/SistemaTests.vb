@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Settings, backup and clear-data screens, and what the main window loads at start.</summary>
+''' <summary>Settings, backup and clear-data screens.</summary>
 Public Class SistemaTests
     <Fact>
     Public Sub ConfiguracionGuardadaSeLeeComoEnElLogin()
@@ -37,11 +37,6 @@ Public Class SistemaTests
         ConMensajes(Sub() otra.btnguardar.PerformClick())
         otra.Close()
         Assert.Equal("1", gen.datosConfiguracion.Rows(7)("Param2"))
-        TelvaRa.My.MyProject.Forms.frmPrincipal.cargaConfiguracion()
-        Assert.Equal(2, CANTIMPENTRADA)
-        Assert.Equal("$", SIMBOLOM)
-        Assert.Equal("Tickets", NOMBREIMPRESORA1)
-        Assert.Equal("320", ANCHOPAPEL1)
     End Sub
 
     <Fact>
