@@ -23,4 +23,19 @@ Public Class BaseDatosTests
         Assert.Equal(12, gen.datosConfiguracion.Rows.Count)
         Assert.Equal(3, Consulta("select * from estado_casillero").Rows.Count)
     End Sub
+    <Fact>
+    Public Sub MontosSeLeenComoNumerosYFechasComoFechas()
+        Nueva()
+        Consulta("insert into clientes(Rut,Nombre,Telefono) values('a@b.cl','Ana','9')")
+        Consulta("insert into operacion_prenda(IDCliente,IDUsuario,IDEstado,Total,Abono,Saldo,FechaOperacion,FechaEntrega) values(1,1,1,'4500.5',1000,3500.5,'2026-12-01 10:00:00','2026-12-02 18:00:00')")
+        Consulta("insert into operacion_prenda_pago(CodigoCaja,IDOperacion,IDMedioPago,FechaOperacion,Monto) values(1,1,1,'2026-12-01 10:00:00',1000)")
+        Dim ord As New clsOrdenes
+        Assert.Equal(1, ord.getIDUltimaOperacionPrenda())
+        Dim lista = ord.getIngresosFiltrocampo("op.IDOperacion", "1")
+        Assert.Equal(4500.5, CDbl(lista.Rows(0)("Total")))
+        Assert.Equal(3500.5 + 1000, lista.Rows(0)("Saldo") + lista.Rows(0)("Abono"))
+        Assert.IsType(Of DateTime)(lista.Rows(0)("FechaEntrega"))
+        Assert.Equal("Efectivo----", lista.Rows(0)("MedioPago"))
+        Assert.Equal("2026-12-01 10:00:00.000", ord.getMediosPagoOrdenTable(1).Rows(0)("FechaOperacion"))
+    End Sub
 End Class
