@@ -3,8 +3,9 @@ Imports System.Drawing
 ''' <summary>The order ticket and the garment labels of frmPrincipal.imprimir, rendered without a printer.</summary>
 Public Class ImprimirTests
     ''' <summary>
-    ''' An order entered as Ingresos enters it (its grid handed to clsOrdenes) and paid with a deposit:
-    ''' CAMISAS in two groups (Lavado: Camisa and Corbata; Planchado: Pantalón), ALFOMBRAS in one.
+    ''' An order entered as Ingresos enters it (its grid's rows as addProd lays them, handed to clsOrdenes)
+    ''' and paid with a deposit: CAMISAS in two groups (Lavado: Camisa and Corbata; Planchado: Pantalón),
+    ''' ALFOMBRAS in one.
     ''' </summary>
     Private Function Orden() As Integer
         Nueva()
@@ -18,7 +19,6 @@ Public Class ImprimirTests
         Dim cli As New clsClientes With {.nombre = "Ana Pérez", .telefono = "99887766"}
         cli.insertarCliente(cli)
         Dim ing As New Ingresos
-        ing.dgvOrdenes = New DataGridView With {.ColumnCount = 9, .AllowUserToAddRows = False}
         ing.dgvOrdenes.Rows.Add(0, "", "", "", "Lavado", "Sin almidón", "Nota", "0", 1)
         ing.dgvOrdenes.Rows.Add(1, 2, "u", "Camisa", 3000, "Cuello sucio", "Nota", 1, 1)
         ing.dgvOrdenes.Rows.Add(2, 1, "u", "Corbata", 1000, "", "Nota", 1, 1)
