@@ -12,6 +12,7 @@ db="${XDG_CONFIG_HOME:-$HOME/.config}/Solfeno/bdpventlavan.sdf"
 mkdir -p "$(dirname "$db")"
 [ -f "$db" ] || sqlite3 "$db" < src/bdpventlavan.sql
 pgrep -x cupsd >/dev/null || cupsd
+grep -q '^Label 1' /etc/cups/cups-pdf.conf || echo 'Label 1' >> /etc/cups/cups-pdf.conf
 lpstat -p Tickets >/dev/null 2>&1 || lpadmin -p Tickets -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_noopt.ppd
 mono stubs/MailService/bin/Debug/net48/MailService.exe 3600 "$HOME/outbox" &
 correo=$!
