@@ -220,8 +220,8 @@ Public Class frmProductos
             lblid.Text = dgvProductos(0, dgvProductos.CurrentRow.Index).Value
             cboUnidad.SelectedValue = dgvProductos(4, dgvProductos.CurrentRow.Index).Value
             txtValor.Text = dgvProductos(5, dgvProductos.CurrentRow.Index).Value
-            cboCategoria.SelectedValue = dgvProductos(6, dgvProductos.CurrentRow.Index).Value
-            cboSubcategoria.SelectedValue = dgvProductos(7, dgvProductos.CurrentRow.Index).Value
+            cboCategoria.SelectedValue = CInt(dgvProductos(6, dgvProductos.CurrentRow.Index).Value)
+            cboSubcategoria.SelectedValue = CInt(dgvProductos(7, dgvProductos.CurrentRow.Index).Value)
             txtNombre.Text = dgvProductos(1, dgvProductos.CurrentRow.Index).Value
             btnModificar.Enabled = True
         Catch ex As Exception

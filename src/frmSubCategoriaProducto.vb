@@ -109,7 +109,7 @@ Public Class frmSubCategoriaProducto
             txtSubCatmodificada.Text = e.Node.Text
             lblID.Text = e.Node.Name
             lblElimina.Text = e.Node.Text
-            cboCategoria.SelectedValue = e.Node.Parent.Name
+            cboCategoria.SelectedValue = CInt(e.Node.Parent.Name)
         End If
         Exit Sub
     End Sub
