@@ -499,6 +499,14 @@ Public Class clsGeneral
             Return True
         End If
     End Function
+    Public Function listarEstadosOperacion() As DataTable
+        Dim da As SqlCeDataAdapter
+        Dim dt As New DataTable
+        _query = "select IDEstado,Nombre FROM estados_operacion order by IDEstado"
+        da = New SqlCeDataAdapter(_query, oBcn._cnn)
+        da.Fill(dt)
+        Return dt
+    End Function
     Public Function desactivaIdentity(ByVal table As String) As Boolean
         Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         Try
@@ -753,6 +761,15 @@ Public Class clsGeneral
         Catch ex As Exception
             Return False
         End Try
+    End Function
+    Public Function getCasillerosOperacion(ByVal idoperacion As Integer) As DataTable
+        Dim da As SqlCeDataAdapter
+        Dim dt As New DataTable
+        _query = "select IDCasillero FROM casillero_operacion where Estado=1 and IDOperacion=@idoperacion"
+        da = New SqlCeDataAdapter(_query, oBcn._cnn)
+        da.SelectCommand.Parameters.AddWithValue("@idoperacion", idoperacion)
+        da.Fill(dt)
+        Return dt
     End Function
     Public Function ConvertFileToBase64(ByVal fileName As String) As String
         Dim data As Byte() = System.IO.File.ReadAllBytes(fileName)

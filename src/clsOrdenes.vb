@@ -760,21 +760,23 @@ Public Class clsOrdenes
 
     End Function
 
-    Public Function modificaOrdenCobrar(ByVal operacion As Integer, ByVal descuento As Double, ByVal totalfin As Double, ByVal mediopago As String, ByVal concepto As String, ByVal abono As Double) As Boolean
+    Public Function modificaOrdenCobrar(ByVal operacion As Integer, ByVal descuento As Double, ByVal totalfin As Double, ByVal mediopago As String, ByVal concepto As String, ByVal abono As Double, Optional ByVal fechapago As String = Nothing) As Boolean
         Dim saldo As Double = 0
+        ' FechaPago is now unless a payment date is given (frmPagarFecha).
+        Dim fecha As String = If(fechapago Is Nothing, "getdate()", "@fechapago")
         If Not abono = 0 Then
             saldo = totalfin - abono
         End If
         If concepto = "PAGO" Then
             Me._query = "update operacion_prenda set   IDMedioPago=" & mediopago & _
-            ",Descuento= " & descuento.ToString.Replace(",", ".") & ",Total= " & totalfin.ToString.Replace(",", ".") & ",Abono= " & abono.ToString.Replace(",", ".") & ",FechaPago=getdate(),Saldo=" & saldo.ToString.Replace(",", ".") & " where IDOperacion=" & operacion
+            ",Descuento= " & descuento.ToString.Replace(",", ".") & ",Total= " & totalfin.ToString.Replace(",", ".") & ",Abono= " & abono.ToString.Replace(",", ".") & ",FechaPago=" & fecha & ",Saldo=" & saldo.ToString.Replace(",", ".") & " where IDOperacion=" & operacion
         ElseIf concepto = "ABONO" Then
             saldo = totalfin - abono
             Me._query = "update operacion_prenda set   IDMedioPago=" & mediopago & _
                        ",Descuento= " & descuento.ToString.Replace(",", ".") & ",Total= " & totalfin.ToString.Replace(",", ".") & ",Abono= " & abono.ToString.Replace(",", ".") & ",Saldo=" & saldo.ToString.Replace(",", ".") & " where IDOperacion=" & operacion
         Else
             _query = "update operacion_prenda set   IDMedioPago=" & mediopago & _
-            ",FechaPago=getdate(),Saldo=0 where IDOperacion=" & operacion
+            ",FechaPago=" & fecha & ",Saldo=0 where IDOperacion=" & operacion
 
         End If
 
@@ -785,6 +787,7 @@ Public Class clsOrdenes
 
 
             Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
+            If _query.Contains("@fechapago") Then cmd.Parameters.AddWithValue("@fechapago", fechapago)
             If cmd.ExecuteNonQuery < 1 Then
                 Return False
             End If

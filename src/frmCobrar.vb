@@ -3,7 +3,7 @@ Public Class frmCobrar
     Dim objGeneral As New clsGeneral
     Public cantImp As Integer
     Public concepto As String
-    Public fechaPago As String = "getdate()"
+    Public fechaPago As String
     ''' <summary>
     ''' This holds the last input that had focus ("PGA", "DCTO" or "ABNO"). Clicking a Button takes
     ''' focus away, so the banknote and Limpiar buttons use this value instead of Focused.
@@ -94,7 +94,7 @@ Public Class frmCobrar
 
                 ' The order is updated before the deposit is recorded, and both use the same
                 ' method code.
-                objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, concepto, imprimirtotalabono)
+                objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, concepto, imprimirtotalabono, fechaPago)
                 objOrden.abonoOrden(lblid.Text, imprimirtotalabono, mp)
                 If chknoimprime.Checked = False Then
                     frmPrincipal.imprimir(1, lblid.Text, Me, cantImp, concepto, txtTotalAbono.Text, "", "", False)
@@ -120,7 +120,7 @@ Public Class frmCobrar
             concepto = "PAGO RESTANTE"
             ' Only the pending balance in lblsaldo is recorded and printed here, not the full
             ' total.
-            objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, "RESTANTE", 0)
+            objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, "RESTANTE", 0, fechaPago)
             objOrden.abonoOrden(lblid.Text, lblsaldo.Text, mp)
             If chknoimprime.Checked = False Then
                 frmPrincipal.imprimir(1, lblid.Text, Me, cantImp, concepto, lblsaldo.Text, "", "", False)
@@ -130,7 +130,7 @@ Public Class frmCobrar
             Ingresos.blanqueatodo()
         Else
             ' A full payment records lblTotalPagar and prints both tickets.
-            objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, "PAGO", 0)
+            objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, "PAGO", 0, fechaPago)
             objOrden.abonoOrden(lblid.Text, lblTotalPagar.Text, mp)
             If chknoimprime.Checked = False Then
                 frmPrincipal.imprimir(1, lblid.Text, Me, cantImp, concepto, 0, "", "", False)

@@ -61,6 +61,7 @@ Partial Class frmListaIngresos
         Me.CambiarFechaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImprimirArtículoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImprimirToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PagarEnNuevaFechaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.txtTicket = New System.Windows.Forms.TextBox()
         Me.Panel1.SuspendLayout()
@@ -477,9 +478,9 @@ Partial Class frmListaIngresos
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PagarToolStripMenuItem, Me.CambiarEstadoToolStripMenuItem, Me.DescargarPDFToolStripMenuItem, Me.CambiarFechaToolStripMenuItem, Me.ImprimirArtículoToolStripMenuItem, Me.ImprimirToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PagarToolStripMenuItem, Me.CambiarEstadoToolStripMenuItem, Me.DescargarPDFToolStripMenuItem, Me.CambiarFechaToolStripMenuItem, Me.ImprimirArtículoToolStripMenuItem, Me.ImprimirToolStripMenuItem, Me.PagarEnNuevaFechaToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
-        Me.ContextMenuStrip1.Size = New System.Drawing.Size(270, 220)
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(270, 256)
         '
         'PagarToolStripMenuItem
         '
@@ -516,6 +517,12 @@ Partial Class frmListaIngresos
         Me.ImprimirToolStripMenuItem.Name = "ImprimirToolStripMenuItem"
         Me.ImprimirToolStripMenuItem.Size = New System.Drawing.Size(269, 36)
         Me.ImprimirToolStripMenuItem.Text = "Imprimir Orden"
+        '
+        'PagarEnNuevaFechaToolStripMenuItem
+        '
+        Me.PagarEnNuevaFechaToolStripMenuItem.Name = "PagarEnNuevaFechaToolStripMenuItem"
+        Me.PagarEnNuevaFechaToolStripMenuItem.Size = New System.Drawing.Size(269, 36)
+        Me.PagarEnNuevaFechaToolStripMenuItem.Text = "Pagar en nueva fecha"
         '
         'Label5
         '
@@ -605,4 +612,5 @@ Partial Class frmListaIngresos
     Friend WithEvents frmAsignarTrabajo As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents txtTicket As System.Windows.Forms.TextBox
+    Friend WithEvents PagarEnNuevaFechaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -82,7 +82,7 @@ Public Class frmListaIngresos
         End If
         lblTotalvendido.Text = SIMBOLOM & " " & total
     End Sub
-    Private Sub txtticket_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtticket_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtTicket.KeyPress
         If e.KeyChar = Chr(13) Then
             limpiafiltro1("txtTicket")
             filtro1("op.TICKET")
@@ -585,7 +585,11 @@ Public Class frmListaIngresos
                 oXL.Quit()
                 MessageBox.Show("Exportación guardada correctamente")
                 frmProgress.Close()
-                Process.Start(rutaGuardar)
+                Try
+                    Process.Start(rutaGuardar)
+                Catch ex As Exception
+                    ' Saved already; only opening it failed (no program for the file).
+                End Try
             Catch ex As Exception
                 MessageBox.Show("Error " & ex.Message)
                 frmProgress.Close()
@@ -595,12 +599,12 @@ Public Class frmListaIngresos
     End Sub
 
 
-    Private Sub PagarEnNuevaFechaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub PagarEnNuevaFechaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PagarEnNuevaFechaToolStripMenuItem.Click
         If dgvIngresos.CurrentRow Is Nothing Then
             MessageBox.Show("Seleccione ingreso  que desea pagar", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If IsDBNull(dgvIngresos.Item(11, dgvIngresos.CurrentRow.Index).Value) Then
+        If IsDBNull(dgvIngresos.Item(10, dgvIngresos.CurrentRow.Index).Value) Then
             frmPagarFecha.Close()
             frmPagarFecha.Show()
         Else
@@ -1008,7 +1012,11 @@ Public Class frmListaIngresos
                 oXL.Quit()
                 MessageBox.Show("Exportación guardada correctamente")
                 frmProgress.Close()
-                Process.Start(rutaGuardar)
+                Try
+                    Process.Start(rutaGuardar)
+                Catch ex As Exception
+                    ' Saved already; only opening it failed (no program for the file).
+                End Try
             Catch ex As Exception
                 MessageBox.Show("Error " & ex.Message)
                 frmProgress.Close()

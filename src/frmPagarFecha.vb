@@ -4,16 +4,14 @@ Public Class frmPagarFecha
         ' Closing first makes Show open a fresh frmCobrar without earlier values.
         frmCobrar.Close()
         frmCobrar.Show()
-        ' Needs a selected row in dgvIngresos, and columns 0, 7, 5, 6 and 11 must match its
-        ' layout.
+        ' Needs a selected row in dgvIngresos; columns 0, 6, 4, 5 and 8 as its Pagar reads them.
         frmCobrar.lblid.Text = frmListaIngresos.dgvIngresos.Item(0, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
-        frmCobrar.lblTotalPagar.Text = frmListaIngresos.dgvIngresos.Item(7, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
-        frmCobrar.lbltotalsdcto.Text = frmListaIngresos.dgvIngresos.Item(5, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
-        frmCobrar.txtdescuento.Text = frmListaIngresos.dgvIngresos.Item(6, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
+        frmCobrar.lblTotalPagar.Text = frmListaIngresos.dgvIngresos.Item(6, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
+        frmCobrar.lbltotalsdcto.Text = frmListaIngresos.dgvIngresos.Item(4, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
+        frmCobrar.txtdescuento.Text = frmListaIngresos.dgvIngresos.Item(5, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
         frmCobrar.txtdescuento.Enabled = False
-        frmCobrar.lblcliente.Text = frmListaIngresos.dgvIngresos.Item(11, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
-        ' Stored already wrapped in single quotes.
-        frmCobrar.fechaPago = "'" + dtFecha.Value.ToString("yyyy-MM-dd HH:mm:ss") + "'"
+        frmCobrar.lblcliente.Text = frmListaIngresos.dgvIngresos.Item(8, frmListaIngresos.dgvIngresos.CurrentRow.Index).Value
+        frmCobrar.fechaPago = dtFecha.Value.ToString("yyyy-MM-dd HH:mm:ss")
 
         Me.Close()
         frmCobrar.Focus()

@@ -1,0 +1,167 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>The order list's jobs: changing an order's state, paying on another date, exporting.</summary>
+Public Class ListaIngresosTests
+    <Fact>
+    Public Sub CambioEstadoListoYEntregado()
+        Dim id As Integer = NuevaOrden(Prepara(), "Ana", "T1", 1)
+        Dim gen As New clsGeneral
+        gen.addCasillero("C1", "Casillero 1", 1, 1)
+        gen.cambiaEstadoCasillero(1, 2)
+        gen.addCasilleroOperacion(1, id)
+        Dim lista = AbreLista()
+        Dim mensajes = CambiaEstado(lista, "Listo", Sub(f)
+                                                  Assert.Equal(CStr(id), f.lblnrodoc.Text)
+                                                  Assert.Equal("Ana", f.lblcliente.Text)
+                                                  Assert.Equal("Recibido", f.lblestadoactual.Text)
+                                              End Sub)
+        Assert.Contains("no tiene email configurado", mensajes.Single())
+        Dim op = Consulta("select IDEstado, FechaListo, FechaSalida from operacion_prenda").Rows(0)
+        Assert.Equal(4, CInt(op("IDEstado")))
+        Assert.False(IsDBNull(op("FechaListo")))
+        Assert.True(IsDBNull(op("FechaSalida")))
+
+        Dim orden As New clsOrdenes
+        orden.modificaOrdenCobrar(id, 0, 1500, 1, "PAGO", 0)
+        orden.abonoOrden(id, 1500, 1)
+        Assert.Empty(CambiaEstado(lista, "Entregado"))
+        op = Consulta("select IDEstado, FechaSalida, IDUsuarioEntrega from operacion_prenda").Rows(0)
+        Assert.Equal(2, CInt(op("IDEstado")))
+        Assert.False(IsDBNull(op("FechaSalida")))
+        Assert.Equal(1, CInt(op("IDUsuarioEntrega")))
+        Assert.Equal(1, CInt(Consulta("select IDEstado from casillero").Rows(0)(0)))
+        Assert.Equal(0, CInt(Consulta("select Estado from casillero_operacion").Rows(0)(0)))
+        Assert.Equal("Entregado", lista.dgvIngresos.Item(3, 0).Value)
+        lista.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OrdenImpagaNoSeEntrega()
+        NuevaOrden(Prepara(), "Ana", "T1", 1)
+        Dim lista = AbreLista()
+        Assert.Contains("no está pagada", CambiaEstado(lista, "Entregado").Single())
+        Dim op = Consulta("select IDEstado, FechaSalida from operacion_prenda").Rows(0)
+        Assert.Equal(1, CInt(op("IDEstado")))
+        Assert.True(IsDBNull(op("FechaSalida")))
+        TelvaRa.My.MyProject.Forms.frmCambioEstado.Close()
+        lista.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PagarEnNuevaFechaGuardaEsaFecha()
+        Dim ing = Prepara()
+        Dim id As Integer = NuevaOrden(ing, "Ana", "T1", 1)
+        Dim otra As Integer = NuevaOrden(ing, "Beto", "T2", 2)
+        Dim lista = AbreLista()
+        lista.dgvIngresos.CurrentCell = lista.dgvIngresos.Item(0, 1)
+        lista.PagarEnNuevaFechaToolStripMenuItem.PerformClick()
+        Dim pf = TelvaRa.My.MyProject.Forms.frmPagarFecha
+        pf.dtFecha.Value = New Date(2024, 3, 15, 10, 30, 0)
+        Assert.Empty(ConMensajes(Sub() pf.btnPagar.PerformClick()))
+        Dim cobrar = TelvaRa.My.MyProject.Forms.frmCobrar
+        Assert.Equal("1500", cobrar.lblTotalPagar.Text)
+        Assert.Equal("Ana", cobrar.lblcliente.Text)
+        cobrar.chknoimprime.Checked = True
+        Assert.Empty(ConMensajes(Sub() cobrar.btnEfectivo.PerformClick()))
+        Assert.Equal(New Date(2024, 3, 15, 10, 30, 0), CDate(Consulta("select FechaPago from operacion_prenda where IDOperacion=" & id).Rows(0)(0)))
+        Dim pagos = New clsOrdenes().getPagosxId(id)
+        Assert.Equal(1500.0, CDbl(pagos.Rows.Cast(Of DataRow).Single()("Monto")))
+        Assert.Equal(1, CInt(pagos.Rows(0)("IDMedioPago")))
+        Assert.Empty(New clsOrdenes().getPagosxId(otra).Rows)
+        lista.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExportaExcelYPdf()
+        Dim ing = Prepara()
+        Dim id As Integer = NuevaOrden(ing, "Ana", "T1", 1)
+        Dim otra As Integer = NuevaOrden(ing, "Beto", "T2", 2)
+        Dim lista = AbreLista()
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "telvara-lista-" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(carpeta)
+        Assert.Equal({"Exportación guardada correctamente"}, Exporta(Sub() lista.btnExportar.PerformClick(), carpeta))
+        Dim filas = File.ReadAllLines(Path.Combine(carpeta, "lista.xlsx")).Select(Function(l) l.Split(vbTab)).ToList()
+        Assert.Equal(3, filas.Count)
+        Assert.Equal({"NRO DOC", "TICKET"}, {filas(0)(0), filas(0)(18)})
+        Assert.Equal({CStr(otra), "Recibido", "admin", "Lavado", "Camisas", "Terno", "Beto", "T2"}, {filas(1)(0), filas(1)(1), filas(1)(3), filas(1)(4), filas(1)(5), filas(1)(6), filas(1)(14), filas(1)(18)})
+        Assert.Equal({CStr(id), "Camisa", "Ana", "T1"}, {filas(2)(0), filas(2)(6), filas(2)(14), filas(2)(18)})
+
+        Assert.Equal({"Exportación guardada correctamente"}, Exporta(Sub() lista.DescargarPDFToolStripMenuItem.PerformClick(), carpeta))
+        Dim pdf = File.ReadAllLines(Path.Combine(carpeta, "lista.pdf"))
+        Assert.Equal(5, pdf.Length)
+        Assert.StartsWith("DOC" & vbTab, pdf(2))
+        Assert.StartsWith(otra & vbTab, pdf(3))
+        lista.Close()
+        Directory.Delete(carpeta, True)
+    End Sub
+
+    ''' <summary>A fresh base with an open cash register, one family, two products; gives the order screen to take orders on.</summary>
+    Private Function Prepara() As Ingresos
+        Nueva()
+        IDUSUARIO = 1
+        Dim gen As New clsGeneral
+        CODIGOCAJAOPERACION = gen.getUltimoIDCajaOperacion()
+        gen.abreCaja()
+        Dim prod As New clsProductos
+        prod.insertarCategoria("Lavado")
+        prod.insertarSubCategoria(1, "Camisas")
+        prod.insertarProducto("Camisa", 1, 1500, "u")
+        prod.insertarProducto("Terno", 1, 4000, "u")
+        ' frmCobrar clears the default order screen after a payment (Ingresos.blanqueatodo); while its
+        ' designer is a placeholder (src/_PendienteIngresos.vb) it gets here the text boxes that clears.
+        Dim ing = TelvaRa.My.MyProject.Forms.Ingresos
+        For Each p In GetType(Ingresos).GetProperties(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(x) x.PropertyType Is GetType(TextBox))
+            If p.GetValue(ing) Is Nothing Then p.SetValue(ing, New TextBox)
+        Next
+        Return ing
+    End Function
+
+    ''' <summary>An order of one unit of a product for a new client, delivery today, as Ingresos.ingresaorden makes it.</summary>
+    Private Function NuevaOrden(ByVal ing As Ingresos, ByVal cliente As String, ByVal ticket As String, ByVal producto As Integer) As Integer
+        Dim cli As New clsClientes With {.run = "", .nombre = cliente, .telefono = "555"}
+        cli.insertarCliente(cli)
+        Dim idcliente As Integer = cli.buscaClientexTelefonoynombre("555", cliente).Rows(0)("IDCliente")
+        Dim valor As Double = New clsProductos().buscarProductosID(producto).Rows(0)("Valor")
+        ing.dgvOrdenes = New DataGridView With {.ColumnCount = 9, .AllowUserToAddRows = False}
+        ing.dgvOrdenes.Rows.Add(producto, 1, "u", "", valor, "", "", 1, 1)
+        Return New clsOrdenes().insertaOperacionPrenda(idcliente, IDUSUARIO, valor, ticket, 0, 0, "NULL", Now.ToString("yyyy-MM-dd 18:00:00"), "", ing)
+    End Function
+
+    Private Function AbreLista() As frmListaIngresos
+        Dim lista = TelvaRa.My.MyProject.Forms.frmListaIngresos
+        lista.Show()
+        Return lista
+    End Function
+
+    ''' <summary>"Cambiar Estado" on the list's current row, then the new state saved; gives the messages shown.</summary>
+    Private Function CambiaEstado(ByVal lista As frmListaIngresos, ByVal estado As String, Optional ByVal revisa As Action(Of frmCambioEstado) = Nothing) As List(Of String)
+        lista.CambiarEstadoToolStripMenuItem.PerformClick()
+        Dim f = TelvaRa.My.MyProject.Forms.frmCambioEstado
+        If revisa IsNot Nothing Then revisa(f)
+        f.cboEstado.SelectedIndex = f.cboEstado.FindStringExact(estado)
+        Return ConMensajes(Sub() f.btnGuardar.PerformClick())
+    End Function
+
+    ''' <summary>Runs accion answering the name InputBox with "lista" and the FolderBrowserDialog with carpeta.</summary>
+    Private Function Exporta(ByVal accion As Action, ByVal carpeta As String) As List(Of String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "DialogForm" Then
+                                       CType(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), FolderBrowserDialog).SelectedPath = carpeta
+                                       f.DialogResult = DialogResult.OK
+                                   ElseIf f.Text = "Nombre" Then
+                                       f.Controls.OfType(Of TextBox).Single().Text = "lista"
+                                       f.DialogResult = DialogResult.OK
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Return ConMensajes(accion)
+        Finally
+            t.Stop()
+        End Try
+    End Function
+End Class
