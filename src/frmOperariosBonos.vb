@@ -231,7 +231,11 @@ Public Class frmOperariosBonos
                 MessageBox.Show("Exportación guardada correctamente")
                 frmProgress.Close()
                 ' Opens the saved file only after Excel has quit.
-                System.Diagnostics.Process.Start(rutacompleta)
+                Try
+                    System.Diagnostics.Process.Start(rutacompleta)
+                Catch ex As Exception
+                    ' Saved already; only opening it failed (no program for the file).
+                End Try
 
             Catch ex As Exception
                 MessageBox.Show("Error " & ex.Message)
