@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>The order list's jobs: changing an order's state, paying on another date, exporting.</summary>
 Public Class ListaIngresosTests
@@ -80,14 +79,14 @@ Public Class ListaIngresosTests
         Dim lista = AbreLista()
         Dim carpeta As String = Path.Combine(Path.GetTempPath(), "telvara-lista-" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(carpeta)
-        Assert.Equal({"Exportación guardada correctamente"}, Exporta(Sub() lista.btnExportar.PerformClick(), carpeta))
+        Assert.Equal({"Exportación guardada correctamente"}, ConMensajes(Sub() ConDialogos(carpeta, "lista", Sub() lista.btnExportar.PerformClick())))
         Dim filas = File.ReadAllLines(Path.Combine(carpeta, "lista.xlsx")).Select(Function(l) l.Split(vbTab)).ToList()
         Assert.Equal(3, filas.Count)
         Assert.Equal({"NRO DOC", "TICKET"}, {filas(0)(0), filas(0)(18)})
         Assert.Equal({CStr(otra), "Recibido", "admin", "Lavado", "Camisas", "Terno", "Beto", "T2"}, {filas(1)(0), filas(1)(1), filas(1)(3), filas(1)(4), filas(1)(5), filas(1)(6), filas(1)(14), filas(1)(18)})
         Assert.Equal({CStr(id), "Camisa", "Ana", "T1"}, {filas(2)(0), filas(2)(6), filas(2)(14), filas(2)(18)})
 
-        Assert.Equal({"Exportación guardada correctamente"}, Exporta(Sub() lista.DescargarPDFToolStripMenuItem.PerformClick(), carpeta))
+        Assert.Equal({"Exportación guardada correctamente"}, ConMensajes(Sub() ConDialogos(carpeta, "lista", Sub() lista.DescargarPDFToolStripMenuItem.PerformClick())))
         Dim pdf = File.ReadAllLines(Path.Combine(carpeta, "lista.pdf"))
         Assert.Equal(5, pdf.Length)
         Assert.StartsWith("DOC" & vbTab, pdf(2))
@@ -108,13 +107,7 @@ Public Class ListaIngresosTests
         prod.insertarSubCategoria(1, "Camisas")
         prod.insertarProducto("Camisa", 1, 1500, "u")
         prod.insertarProducto("Terno", 1, 4000, "u")
-        ' frmCobrar clears the default order screen after a payment (Ingresos.blanqueatodo); while its
-        ' designer is a placeholder (src/_PendienteIngresos.vb) it gets here the text boxes that clears.
-        Dim ing = TelvaRa.My.MyProject.Forms.Ingresos
-        For Each p In GetType(Ingresos).GetProperties(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(x) x.PropertyType Is GetType(TextBox))
-            If p.GetValue(ing) Is Nothing Then p.SetValue(ing, New TextBox)
-        Next
-        Return ing
+        Return TelvaRa.My.MyProject.Forms.Ingresos
     End Function
 
     ''' <summary>An order of one unit of a product for a new client, delivery today, as Ingresos.ingresaorden makes it.</summary>
@@ -123,7 +116,7 @@ Public Class ListaIngresosTests
         cli.insertarCliente(cli)
         Dim idcliente As Integer = cli.buscaClientexTelefonoynombre("555", cliente).Rows(0)("IDCliente")
         Dim valor As Double = New clsProductos().buscarProductosID(producto).Rows(0)("Valor")
-        ing.dgvOrdenes = New DataGridView With {.ColumnCount = 9, .AllowUserToAddRows = False}
+        ing.dgvOrdenes.Rows.Clear()
         ing.dgvOrdenes.Rows.Add(producto, 1, "u", "", valor, "", "", 1, 1)
         Return New clsOrdenes().insertaOperacionPrenda(idcliente, IDUSUARIO, valor, ticket, 0, 0, "NULL", Now.ToString("yyyy-MM-dd 18:00:00"), "", ing)
     End Function
@@ -141,27 +134,5 @@ Public Class ListaIngresosTests
         If revisa IsNot Nothing Then revisa(f)
         f.cboEstado.SelectedIndex = f.cboEstado.FindStringExact(estado)
         Return ConMensajes(Sub() f.btnGuardar.PerformClick())
-    End Function
-
-    ''' <summary>Runs accion answering the name InputBox with "lista" and the FolderBrowserDialog with carpeta.</summary>
-    Private Function Exporta(ByVal accion As Action, ByVal carpeta As String) As List(Of String)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "DialogForm" Then
-                                       CType(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), FolderBrowserDialog).SelectedPath = carpeta
-                                       f.DialogResult = DialogResult.OK
-                                   ElseIf f.Text = "Nombre" Then
-                                       f.Controls.OfType(Of TextBox).Single().Text = "lista"
-                                       f.DialogResult = DialogResult.OK
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Return ConMensajes(accion)
-        Finally
-            t.Stop()
-        End Try
     End Function
 End Class

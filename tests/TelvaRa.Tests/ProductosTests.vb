@@ -276,29 +276,4 @@ Public Class ProductosTests
         Assert.Empty(Filas(f.dgvPorcentajes))
         f.Close()
     End Sub
-
-    ''' <summary>Runs accion answering the file-name InputBox with nombre and the folder dialog with carpeta.</summary>
-    Private Sub ConDialogos(ByVal carpeta As String, ByVal nombre As String, ByVal accion As Action)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "DialogForm" Then
-                                       Dim d = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                       If TypeOf d Is FolderBrowserDialog Then
-                                           DirectCast(d, FolderBrowserDialog).SelectedPath = carpeta
-                                           f.DialogResult = DialogResult.OK
-                                       End If
-                                   ElseIf f.Text = "Nombre" AndAlso f.Modal Then
-                                       f.Controls.OfType(Of TextBox).Single().Text = nombre
-                                       f.DialogResult = DialogResult.OK
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            accion()
-        Finally
-            t.Stop()
-        End Try
-    End Sub
 End Class
