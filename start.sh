@@ -4,7 +4,7 @@
 # stand-in (CUPS with cups-pdf as the printer "Tickets" that configuracion 2 names; each print lands as a PDF in ~/PDF).
 set -euo pipefail
 cd "$(dirname "$0")"
-pkgs="mono-complete xvfb xauth xdg-utils sqlite3 cups printer-driver-cups-pdf"
+pkgs="mono-complete xvfb xauth sqlite3 cups printer-driver-cups-pdf"
 dpkg -s $pkgs >/dev/null 2>&1 || { apt-get update -qq; DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $pkgs >/dev/null; }
 dotnet build src -nologo -v q
 dotnet build stubs/MailService -nologo -v q

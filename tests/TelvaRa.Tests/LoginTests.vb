@@ -11,6 +11,11 @@ Public Class LoginTests
         f.txtclave.Text = "admin"
         Assert.Contains("Regístrese para su primer uso", ConMensajes(Sub() f.btnEntrar.PerformClick()))
         Assert.False(TelvaRa.My.MyProject.Forms.frmPrincipal.Visible)
+        f.btnRegistrar.PerformClick()
+        Dim r = TelvaRa.My.MyProject.Forms.frmRegistrar
+        r.txtNombre.Text = "Lavandería"
+        Assert.Contains("no está registrada", ConMensajes(Sub() r.btnRegistrar.PerformClick()).Single())
+        r.Close()
         Dim d As New frmDeposito
         d.Show()
         d.txtMasD.Text = "deposito"
