@@ -17,7 +17,7 @@ Public Class frmConfiguracion
 
         If dt.Rows.Count > 0 Then
 
-            cboMoneda.SelectedValue = dt.Rows(0).Item("Param1")
+            cboMoneda.SelectedValue = CInt(dt.Rows(0).Item("Param1"))
             lblIDConf.Text = dt.Rows(0).Item("IDConfiguracion")
 
             If dt.Rows(2).Item("Param3") = "1" Then

@@ -7,7 +7,6 @@ Public Class SistemaTests
         Nueva()
         Dim f As New frmConfiguracion
         f.Show()
-        f.cboMoneda.SelectedIndex = 0
         f.txtNombre.Text = "Lavandería Sol"
         ConMensajes(Sub() f.btnGuardarconf.PerformClick())
         f.TabControl1.SelectedTab = f.TabPage3
