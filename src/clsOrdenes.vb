@@ -326,15 +326,7 @@ Public Class clsOrdenes
 
     End Function
     Public Function getDatosEmpresa() As DataTable
-        Dim dt_resultado As New DataTable
-        _query = " select Nombre,Rut,Giro,Direccion,Ciudad,Telefono,RutRemote,condiciones,Email,Logo  from empresa where IDEmpresa=1"
-        Dim da As New SqlCeDataAdapter(_query, oBcn._cnn)
-        Try
-            da.Fill(dt_resultado)
-        Catch ex As Exception
-
-        End Try
-        Return dt_resultado
+        Return New clsGeneral().listarEmpresa()
     End Function
     Public Function getPagosxId(ByVal idoperacion As Integer) As DataTable
         Dim dt_resultado As New DataTable
