@@ -66,8 +66,8 @@ Partial Public Class Ingresos
         Else
 
             concepto = "PAGO"
-            objOrden.modificaOrdenCobrar(lblid.Text, descuento, Double.Parse(lblTotalPagar.Text.ToString.Replace(".", ",")), mp, "PAGO", 0)
-            objOrden.abonoOrden(lblid.Text, Double.Parse(lblTotalPagar.Text.ToString.Replace(".", ",")), mp)
+            objOrden.modificaOrdenCobrar(lblid.Text, descuento, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", ".")), mp, "PAGO", 0)
+            objOrden.abonoOrden(lblid.Text, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", ".")), mp)
             ' Only the full-payment branch sends the order to the remote server or emails the
             ' customer.
             If SENDREMOTE Then
@@ -81,7 +81,7 @@ Partial Public Class Ingresos
 
             If chkEnviaEmail.Checked Then
                 Dim cod_output As String = ""
-                objGeneral.sendEmail(SERVERSMPT, CInt(PORTEMAIL), ENCRIPTEMAIL, EMAILUSER, CONTRAUSER, "Orden de trabajo Nº " + lblid.Text, "Saludos", emailcliente, "Adjuntamos orden generada Nº " + lblid.Text, "", "", cod_output)
+                objGeneral.sendEmail(SERVERSMPT, Val(PORTEMAIL), ENCRIPTEMAIL, EMAILUSER, CONTRAUSER, "Orden de trabajo Nº " + lblid.Text, "Saludos", emailcliente, "Adjuntamos orden generada Nº " + lblid.Text, "", "", cod_output)
             End If
 
             finingresabien()
@@ -267,7 +267,7 @@ Partial Public Class Ingresos
 
         Try
             Dim pagacon As Double = Convert.ToDouble(txtPagaCon.Text)
-            Dim cuentatotal As Double = Convert.ToDouble(lblTotalPagar.Text.Replace(".", ","))
+            Dim cuentatotal As Double = Convert.ToDouble(lblTotalPagar.Text.Replace(",", "."))
             Me.lblVuelto.Text = dosDecimales(pagacon - cuentatotal)
         Catch ex As Exception
             Me.lblVuelto.Text = 0

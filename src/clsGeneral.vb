@@ -556,7 +556,7 @@ Public Class clsGeneral
                 End If
 
 
-                If sendEmail(ModuleGeneral.SERVERSMPT, ModuleGeneral.PORTEMAIL, ModuleGeneral.ENCRIPTEMAIL, ModuleGeneral.EMAILUSER, ModuleGeneral.CONTRAUSER, "Notificación orden" & titulo, "", email, ctn, califica, edc, "") = True Then
+                If sendEmail(ModuleGeneral.SERVERSMPT, Val(ModuleGeneral.PORTEMAIL), ModuleGeneral.ENCRIPTEMAIL, ModuleGeneral.EMAILUSER, ModuleGeneral.CONTRAUSER, "Notificación orden" & titulo, "", email, ctn, califica, edc, "") = True Then
                     MessageBox.Show("Guardado y envio de email correcto")
                 Else
                     MessageBox.Show("Guardado pero no se pudo enviar email, verifique conexion a internet y email ", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)

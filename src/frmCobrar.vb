@@ -75,7 +75,7 @@ Public Class frmCobrar
         If CheckBox1.Checked = True Then
             ' Commas become dots before parsing. A deposit is accepted only if it does not exceed
             ' the discounted total.
-            If txtTotalAbono.Text <> "" And Double.Parse(txtTotalAbono.Text.ToString().Replace(",", ".")) <= Double.Parse(lblTotalPagar.Text.ToString().Replace(",", ".")) Then
+            If txtTotalAbono.Text <> "" AndAlso Double.Parse(txtTotalAbono.Text.ToString().Replace(",", ".")) <= Double.Parse(lblTotalPagar.Text.ToString().Replace(",", ".")) Then
                 Dim imprimirtotalabono As Double
                 ' A deposit that clears the order still counts as PAGO. That happens when nothing
                 ' remains (e.g. 8500 total, 8500 deposit, restante "0") or when it equals the

@@ -208,6 +208,9 @@ Public Class frmConfiguracion
             SERVERSMPT = txtServerSmpt.Text
             PORTEMAIL = txtPort.Text
             ENCRIPTEMAIL = cboEncriptacion.Text
+            EMAILUSER = txtemail.Text
+            CONTRAUSER = txtPassword.Text
+            WSPUSER = txtwsp.Text
 
             objGeneral.updateDatosConfiguracion(8, "Envia Email cliente", sensin, "")
             objGeneral.updateDatosConfiguracion(6, txtwsp.Text, txtemail.Text, txtPassword.Text)

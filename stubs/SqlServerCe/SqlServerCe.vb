@@ -21,8 +21,28 @@ Namespace System.Data.SqlServerCe
             End Get
         End Property
 
+        ''' <summary>
+        ''' Opens the base. A datetime column holds a date written without its time as that day at 00:00:00, as SQL
+        ''' Server Compact does; this connection's triggers add the time that SQLite, keeping the text, would not.
+        ''' </summary>
         Public Sub Open()
             Inner.Open()
+            Dim triggers As New List(Of String)
+            Using cmd As New SqliteCommand("SELECT m.name, c.name FROM sqlite_master m, pragma_table_info(m.name) c WHERE m.type='table' AND lower(c.type)='datetime'", Inner)
+                Using rd As SqliteDataReader = cmd.ExecuteReader()
+                    While rd.Read()
+                        For Each evento As String In {"INSERT", "UPDATE"}
+                            triggers.Add(String.Format("CREATE TEMP TRIGGER IF NOT EXISTS [{2}_{0}_{1}] AFTER {2} ON main.[{0}] WHEN NEW.[{1}] GLOB '[0-9][0-9][0-9][0-9]-[0-9][0-9]-[0-9][0-9]' " &
+                                                       "BEGIN UPDATE [{0}] SET [{1}] = NEW.[{1}] || ' 00:00:00' WHERE rowid = NEW.rowid; END", rd.GetString(0), rd.GetString(1), evento))
+                        Next
+                    End While
+                End Using
+            End Using
+            For Each trigger As String In triggers
+                Using cmd As New SqliteCommand(trigger, Inner)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
         End Sub
 
         Public Sub Close()
@@ -117,23 +137,48 @@ Namespace System.Data.SqlServerCe
             SelectCommand = New SqlCeCommand(selectCommandText, selectConnection)
         End Sub
 
-        ''' <summary>Fills the table; whole numbers come as Integer, as SQL Server Compact's int does, not as SQLite's Long.</summary>
+        ''' <summary>
+        ''' Fills the table as SQL Server Compact types it: whole numbers come as Integer, not as SQLite's Long, and a
+        ''' column with any decimal value as Double, though SQLite types a computed column from its first value.
+        ''' </summary>
         Public Function Fill(ByVal dataTable As DataTable) As Integer
-            Dim leido As New DataTable
+            Dim filas As New List(Of Object())
             Using cmd As SqliteCommand = SelectCommand.ToSqlite()
-                Using da As New SqliteDataAdapter(cmd)
-                    da.Fill(leido)
+                Dim cerrada As Boolean = cmd.Connection.State = ConnectionState.Closed
+                If cerrada Then cmd.Connection.Open()
+                Using rd As SqliteDataReader = cmd.ExecuteReader()
+                    Dim tipos As New List(Of Type)
+                    For i As Integer = 0 To rd.FieldCount - 1
+                        tipos.Add(rd.GetFieldType(i))
+                    Next
+                    While rd.Read()
+                        Dim valores(rd.FieldCount - 1) As Object
+                        rd.GetValues(valores)
+                        filas.Add(valores)
+                        For i As Integer = 0 To rd.FieldCount - 1
+                            If TypeOf valores(i) Is Double Then tipos(i) = GetType(Double)
+                        Next
+                    End While
+                    Dim nombres As New List(Of String)
+                    For i As Integer = 0 To rd.FieldCount - 1
+                        ' A repeated name gets a number, as a data adapter names it.
+                        Dim nombre As String = rd.GetName(i), n As Integer = 0
+                        While nombres.Contains(nombre, StringComparer.OrdinalIgnoreCase)
+                            n += 1
+                            nombre = rd.GetName(i) & n
+                        End While
+                        nombres.Add(nombre)
+                        If Not dataTable.Columns.Contains(nombre) Then
+                            dataTable.Columns.Add(nombre, If(tipos(i) Is GetType(Long), GetType(Integer), tipos(i)))
+                        End If
+                    Next
                 End Using
+                If cerrada Then cmd.Connection.Close()
             End Using
-            For Each col As DataColumn In leido.Columns
-                If Not dataTable.Columns.Contains(col.ColumnName) Then
-                    dataTable.Columns.Add(col.ColumnName, If(col.DataType Is GetType(Long), GetType(Integer), col.DataType))
-                End If
+            For Each fila As Object() In filas
+                dataTable.Rows.Add(fila)
             Next
-            For Each fila As DataRow In leido.Rows
-                dataTable.Rows.Add(fila.ItemArray)
-            Next
-            Return leido.Rows.Count
+            Return filas.Count
         End Function
     End Class
 
