@@ -86,7 +86,10 @@ Public Class frmVerIngresosFiltro
 
             Next
 
+            ' Bound with autosizing off, then sized to its cells: Mono's grid throws sizing a column that its new row lacks.
+            dgvDetalleIngresos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
             Me.dgvDetalleIngresos.DataSource = tbDetalle
+            dgvDetalleIngresos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
 
             ' Column 3 is Cantidad, which holds strings, so the alignment is set by hand.
             dgvDetalleIngresos.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

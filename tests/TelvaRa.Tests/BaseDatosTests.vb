@@ -38,4 +38,21 @@ Public Class BaseDatosTests
         Assert.Equal("Efectivo----", lista.Rows(0)("MedioPago"))
         Assert.Equal("2026-12-01 10:00:00.000", ord.getMediosPagoOrdenTable(1).Rows(0)("FechaOperacion"))
     End Sub
+
+    ''' <summary>frmCaja totals the open register from a list whose first amount is whole and a later one is not.</summary>
+    <Fact>
+    Public Sub CajaConRetiroConDecimales()
+        Nueva()
+        IDUSUARIO = 1
+        Dim f As New frmCaja
+        f.Show()
+        f.btnAbrirCaja.PerformClick()
+        f.txtDinero.Text = "5000"
+        ConMensajes(Sub() f.btnIngresar.PerformClick(), DialogResult.Yes)
+        f.txtDinero.Text = "1250.5"
+        ConMensajes(Sub() f.btnRetirar.PerformClick(), DialogResult.Yes)
+        Assert.Equal(1250.5, f.dgvCaja.Item(1, 2).Value)
+        Assert.Equal("3749.5", f.lblTotal.Text)
+        f.Close()
+    End Sub
 End Class

@@ -49,6 +49,31 @@ Public Class EmailTests
         Assert.Equal("clave", conf.Rows(0)("Param3"))
     End Sub
 
+    ''' <summary>"Listo" mails the customer: refused while the port and account are unset, sent once frmConfiguracion saved them.</summary>
+    <Fact>
+    Public Sub EmailDeOrdenListaTrasGuardarConfiguracion()
+        ListaIngresosTests.NuevaOrden(ListaIngresosTests.Prepara(), "Ana", "T1", 1)
+        Consulta("update clientes set Rut='ana@correo.cl'")
+        PORTEMAIL = "" ' as login reads them from a fresh base
+        EMAILUSER = ""
+        Dim lista = ListaIngresosTests.AbreLista()
+        Assert.StartsWith("Guardado pero no se pudo enviar email", ListaIngresosTests.CambiaEstado(lista, "Listo").Last())
+        Dim f As New frmConfiguracion
+        f.Show()
+        f.TabControl1.SelectedTab = f.TabPage3
+        f.txtServerSmpt.Text = "smtp.lavanderia.cl"
+        f.txtPort.Text = "587"
+        f.txtemail.Text = "tienda@lavanderia.cl"
+        f.txtPassword.Text = "clave"
+        ConMensajes(Sub() f.btnenviaemail.PerformClick())
+        Assert.Contains("Configuración email guardada correctamente", ConMensajes(Sub() f.btnguardar.PerformClick()))
+        f.Close()
+        Assert.Equal({"Guardado y envio de email correcto"}, ListaIngresosTests.CambiaEstado(lista, "Listo"))
+        lista.Close()
+        Dim mail As String = Assert.Single(Enviados().Where(Function(m) m.Contains("To: ana@correo.cl")))
+        Assert.Contains("Subject: Notificación orden lista", mail)
+    End Sub
+
     ''' <summary>The order mail as Ingresos sends it after intake: the template filled with the content.</summary>
     <Fact>
     Public Sub EmailDeOrdenLlenaLaPlantilla()

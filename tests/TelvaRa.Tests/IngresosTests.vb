@@ -57,6 +57,39 @@ Public Class IngresosTests
         Assert.Equal(1, CInt(pago("IDMedioPago")))
     End Sub
 
+''' <summary>Paid in full in cash: a total with decimals is stored, charged and given change as shown; an unset SMTP port fails only the mail.</summary>
+    <Fact>
+    Public Sub PagoCompletoConDecimales()
+        Nueva()
+        IDUSUARIO = 1
+        Dim gen As New clsGeneral
+        CODIGOCAJAOPERACION = gen.getUltimoIDCajaOperacion()
+        Assert.True(gen.abreCaja("getdate()", ""))
+        Productos(2)
+        Consulta("update productos set Valor=2500 where Unidad='kg'")
+        PORTEMAIL = "" ' as login reads it from a fresh base
+        Dim f As New Ingresos
+        f.Show()
+        CType(f.TabControlFamilia.SelectedTab.Controls.Find("1", True).Single(), Button).PerformClick()
+        CType(f.pnlProd.Controls.Find("2", True).Single(), Button).PerformClick()
+        Dim cantidad As frmCantidad = FormFunctions.GetFormByName(f.Name & "Cant")
+        cantidad.txtCantidad.Text = "1,3"
+        cantidad.btnAceptar.PerformClick()
+        f.txtNombre.Text = "Ana"
+        f.txtTelefono.Text = "912345678"
+        Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+        f.txtdescuento.Text = "5"
+        Assert.Equal("3087.5", f.lblTotalPagar.Text)
+        f.btnEfectivo.PerformClick()
+        f.txtPagaCon.Text = "3100"
+        Assert.Equal("12.5", f.lblVuelto.Text)
+        f.chkEnviaEmail.Checked = True
+        Assert.Contains("Ingreso correcto", ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
+        f.Close()
+        Assert.Equal(3087.5, CDbl(Consulta("select Total from operacion_prenda").Rows(0)(0)))
+        Assert.Equal(3087.5, CDbl(Consulta("select Monto from operacion_prenda_pago").Rows.Cast(Of DataRow).Single()(0)))
+    End Sub
+
     <Fact>
     Public Sub DemoConMasDeDiezProductosNoArmaLaPantalla()
         Nueva()

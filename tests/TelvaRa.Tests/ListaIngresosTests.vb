@@ -60,6 +60,9 @@ Public Class ListaIngresosTests
         Assert.Empty(ConMensajes(Sub() pf.btnPagar.PerformClick()))
         Dim cobrar = TelvaRa.My.MyProject.Forms.frmCobrar
         Assert.Equal("1500", cobrar.lblTotalPagar.Text)
+        cobrar.CheckBox1.Checked = True
+        Assert.Equal({"Error, Faltan datos para abonar"}, ConMensajes(Sub() cobrar.btnEfectivo.PerformClick()))
+        cobrar.CheckBox1.Checked = False
         Assert.Equal("Ana", cobrar.lblcliente.Text)
         cobrar.chknoimprime.Checked = True
         Assert.Empty(ConMensajes(Sub() cobrar.btnEfectivo.PerformClick()))
@@ -68,6 +71,23 @@ Public Class ListaIngresosTests
         Assert.Equal(1500.0, CDbl(pagos.Rows.Cast(Of DataRow).Single()("Monto")))
         Assert.Equal(1, CInt(pagos.Rows(0)("IDMedioPago")))
         Assert.Empty(New clsOrdenes().getPagosxId(otra).Rows)
+        lista.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OrdenMovidaAOtroDiaSeFiltraEnEseDia()
+        Dim id As Integer = NuevaOrden(Prepara(), "Ana", "T1", 1)
+        Dim lista = AbreLista()
+        lista.CambiarFechaToolStripMenuItem.PerformClick()
+        Dim cf = TelvaRa.My.MyProject.Forms.frmCambiarFecha
+        cf.dteFecha.Value = Today.AddDays(1)
+        cf.btnGuardar.PerformClick()
+        Assert.Empty(lista.dgvIngresos.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow))
+        lista.dteFechaDesde.Value = Today.AddDays(1)
+        lista.dteFechaHasta.Value = Today.AddDays(1)
+        lista.btnfiltro2.PerformClick()
+        Assert.Equal(id, CInt(lista.dgvIngresos.Item(0, 0).Value))
+        Assert.Equal(Today.AddDays(1), CDate(lista.dgvIngresos.Item(12, 0).Value))
         lista.Close()
     End Sub
 
@@ -96,7 +116,7 @@ Public Class ListaIngresosTests
     End Sub
 
     ''' <summary>A fresh base with an open cash register, one family, two products; gives the order screen to take orders on.</summary>
-    Private Function Prepara() As Ingresos
+    Friend Shared Function Prepara() As Ingresos
         Nueva()
         IDUSUARIO = 1
         Dim gen As New clsGeneral
@@ -111,7 +131,7 @@ Public Class ListaIngresosTests
     End Function
 
     ''' <summary>An order of one unit of a product for a new client, delivery today, as Ingresos.ingresaorden makes it.</summary>
-    Private Function NuevaOrden(ByVal ing As Ingresos, ByVal cliente As String, ByVal ticket As String, ByVal producto As Integer) As Integer
+    Friend Shared Function NuevaOrden(ByVal ing As Ingresos, ByVal cliente As String, ByVal ticket As String, ByVal producto As Integer) As Integer
         Dim cli As New clsClientes With {.run = "", .nombre = cliente, .telefono = "555"}
         cli.insertarCliente(cli)
         Dim idcliente As Integer = cli.buscaClientexTelefonoynombre("555", cliente).Rows(0)("IDCliente")
@@ -121,14 +141,14 @@ Public Class ListaIngresosTests
         Return New clsOrdenes().insertaOperacionPrenda(idcliente, IDUSUARIO, valor, ticket, 0, 0, "NULL", Now.ToString("yyyy-MM-dd 18:00:00"), "", ing)
     End Function
 
-    Private Function AbreLista() As frmListaIngresos
+    Friend Shared Function AbreLista() As frmListaIngresos
         Dim lista = TelvaRa.My.MyProject.Forms.frmListaIngresos
         lista.Show()
         Return lista
     End Function
 
     ''' <summary>"Cambiar Estado" on the list's current row, then the new state saved; gives the messages shown.</summary>
-    Private Function CambiaEstado(ByVal lista As frmListaIngresos, ByVal estado As String, Optional ByVal revisa As Action(Of frmCambioEstado) = Nothing) As List(Of String)
+    Friend Shared Function CambiaEstado(ByVal lista As frmListaIngresos, ByVal estado As String, Optional ByVal revisa As Action(Of frmCambioEstado) = Nothing) As List(Of String)
         lista.CambiarEstadoToolStripMenuItem.PerformClick()
         Dim f = TelvaRa.My.MyProject.Forms.frmCambioEstado
         If revisa IsNot Nothing Then revisa(f)

@@ -192,6 +192,18 @@ Public Class ProductosTests
         f.OrdenesToolStripMenuItem.PerformClick()
         Dim v = Forms.frmVerIngresosFiltro
         Assert.Equal({2, 1}, Filas(v.dgvIngresos).Select(Function(r) CInt(r.Cells(0).Value)))
+        ' The work of order 2, as "ASIGNAR TRAB." stores it, shown in its detail with each line's operator.
+        For Each op In {"Ana", "Luis"}
+            Assert.True(New clsOperarios().insertarOperario(New clsOperarios With {.nombre = op}))
+        Next
+        Assert.True(New clsOperarios().insertaOperarioAsignacion(1, 1, 2, 1, Now.ToString("yyyy-MM-dd HH:mm:ss"), 1, 1000, 1))
+        Assert.True(New clsOperarios().insertaOperarioAsignacion(3, 2, 2, 1, Now.ToString("yyyy-MM-dd HH:mm:ss"), 2, 2000, 1))
+        v.dgvIngresos.CurrentCell = v.dgvIngresos.Item(1, 1)
+        v.dgvIngresos.CurrentCell = v.dgvIngresos.Item(1, 0)
+        Assert.Equal({"CAMISAS|", "Camisa|Ana", "Pantalón|Luis"}, Filas(v.dgvDetalleIngresos).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(8).Value))
+        Using b As New Drawing.Bitmap(v.dgvDetalleIngresos.Width, v.dgvDetalleIngresos.Height)
+            v.dgvDetalleIngresos.DrawToBitmap(b, New Drawing.Rectangle(Drawing.Point.Empty, b.Size))
+        End Using
         v.Close()
         f.Close()
     End Sub
