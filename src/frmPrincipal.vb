@@ -174,8 +174,9 @@ Public Class frmPrincipal
         lineas.Add(New LineaImpresion With {.Estilo = estilo, .Texto = texto, .Importe = importe})
     End Sub
 
+    ''' <summary>An amount with its thousands and the up to two decimals that the order's totals keep (dosDecimales).</summary>
     Private Function importe(ByVal valor As Object) As String
-        Return (SIMBOLOM & " " & frmListaIngresos.puntos(valor.ToString, 0)).Trim
+        Return (SIMBOLOM & " " & frmListaIngresos.puntos(valor.ToString, 2)).Trim
     End Function
 
     ''' <summary>

@@ -88,6 +88,8 @@ Public Class IngresosTests
         f.Close()
         Assert.Equal(3087.5, CDbl(Consulta("select Total from operacion_prenda").Rows(0)(0)))
         Assert.Equal(3087.5, CDbl(Consulta("select Monto from operacion_prenda_pago").Rows.Cast(Of DataRow).Single()(0)))
+        MONEDA = 14 : SIMBOLOM = "$" ' as the main window loads them
+        Assert.Contains(New frmPrincipal().paginasImpresion(1, "PAGO", 0, "", "", False)(0), Function(l) l.Texto = "TOTAL" AndAlso l.Importe = "$ 3,087.5")
     End Sub
 
     <Fact>
