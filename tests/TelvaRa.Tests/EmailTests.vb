@@ -27,10 +27,8 @@ Public Class EmailTests
         Return Directory.GetFiles(salida, "*.txt").Select(Function(f) File.ReadAllText(f)).ToArray()
     End Function
 
-    ''' <summary>frmConfiguracion's test mail: to the shop's own address, the plain message (no template), and the account saved.</summary>
-    <Fact>
-    Public Sub EmailDePruebaDesdeConfiguracion()
-        Nueva()
+    ''' <summary>frmConfiguracion on its e-mail tab with the shop's account filled in.</summary>
+    Private Shared Function Configuracion() As frmConfiguracion
         Dim f As New frmConfiguracion
         f.Show()
         f.TabControl1.SelectedTab = f.TabPage3
@@ -38,6 +36,14 @@ Public Class EmailTests
         f.txtPort.Text = "587"
         f.txtemail.Text = "tienda@lavanderia.cl"
         f.txtPassword.Text = "clave"
+        Return f
+    End Function
+
+    ''' <summary>frmConfiguracion's test mail: to the shop's own address, the plain message (no template), and the account saved.</summary>
+    <Fact>
+    Public Sub EmailDePruebaDesdeConfiguracion()
+        Nueva()
+        Dim f = Configuracion()
         Assert.Contains("Correo validado correctamente, se le ha enviado un email de prueba", ConMensajes(Sub() f.btnenviaemail.PerformClick()))
         f.Close()
         Dim mail As String = Assert.Single(Enviados())
@@ -58,13 +64,7 @@ Public Class EmailTests
         EMAILUSER = ""
         Dim lista = ListaIngresosTests.AbreLista()
         Assert.StartsWith("Guardado pero no se pudo enviar email", ListaIngresosTests.CambiaEstado(lista, "Listo").Last())
-        Dim f As New frmConfiguracion
-        f.Show()
-        f.TabControl1.SelectedTab = f.TabPage3
-        f.txtServerSmpt.Text = "smtp.lavanderia.cl"
-        f.txtPort.Text = "587"
-        f.txtemail.Text = "tienda@lavanderia.cl"
-        f.txtPassword.Text = "clave"
+        Dim f = Configuracion()
         ConMensajes(Sub() f.btnenviaemail.PerformClick())
         Assert.Contains("Configuración email guardada correctamente", ConMensajes(Sub() f.btnguardar.PerformClick()))
         f.Close()
