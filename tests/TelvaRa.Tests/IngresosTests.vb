@@ -57,7 +57,7 @@ Public Class IngresosTests
         Assert.Equal(1, CInt(pago("IDMedioPago")))
     End Sub
 
-''' <summary>Paid in full in cash: a total with decimals is stored, charged and given change as shown; an unset SMTP port fails only the mail.</summary>
+    ''' <summary>Paid in full in cash: a total with decimals is stored, charged and given change as shown; an unset SMTP port fails only the mail.</summary>
     <Fact>
     Public Sub PagoCompletoConDecimales()
         Nueva()
