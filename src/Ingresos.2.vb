@@ -215,7 +215,12 @@ Partial Public Class Ingresos
         Dim width As Integer = 120
         Dim height As Integer = 110
         Dim i As Integer = 0
-        ' Each subcategory click replaces the whole product list.
+        ' Each subcategory click replaces the whole product list; the old buttons and their fonts
+        ' are released.
+        For Each viejo As Control In pnlProd.Controls.Cast(Of Control).ToList()
+            viejo.Font.Dispose()
+            viejo.Dispose()
+        Next
         pnlProd.Controls.Clear()
         pnlProd.AutoScroll = True
         Dim dt As DataTable

@@ -129,12 +129,13 @@ Partial Public Class Ingresos
 
 
                 ' Unit price is recovered as line total / quantity. Example: 4500 / 3 = 1500,
-                ' leaving quantity 2 and 3000 on the line.
+                ' leaving quantity 2 and 3000 on the line. Below one unit (0.5 kg) the rest goes.
                 Dim opadd As Double = dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value / dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value
-                oferta = opadd * 1
+                Dim baja As Double = Math.Min(1, CDbl(dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value))
+                oferta = opadd * baja
                 txtTotal.Text = Double.Parse(txtTotal.Text) - oferta
 
-                dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value = dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value - 1
+                dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value = dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value - baja
                 dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value = dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value - oferta
                 ' The row goes away only when its quantity reaches exactly 0.
                 If dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value = 0 Then
@@ -145,7 +146,7 @@ Partial Public Class Ingresos
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -162,7 +163,7 @@ Partial Public Class Ingresos
 
             brigAddProd(dgvOrdenes.Item(0, dgvOrdenes.CurrentRow.Index).Value, dgvOrdenes.Item(3, dgvOrdenes.CurrentRow.Index).Value, True, dgvOrdenes.CurrentRow.Index)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

@@ -7,22 +7,19 @@ Partial Public Class Ingresos
     Private Sub payment(ByVal mp As Integer, ByVal myform As Form)
         Dim descuento As Double
         If txtdescuento.Text <> "" Then
-            descuento = CType(Me.txtdescuento.Text, Double)
+            Double.TryParse(Me.txtdescuento.Text, descuento)
         End If
         Dim imprimeterminos As Boolean
         If chkImpTerminos.Checked = True Then
             imprimeterminos = True
         End If
-        ' Inserts the order and keeps its id in lblid; every later save, print, send and email
-        ' call reads the id from that label.
-        lblid.Text = ingresaorden()
-
+        ' Each branch that pays inserts the order first and keeps its id in lblid; every later
+        ' save, print, send and email call reads the id from that label. A deposit is checked
+        ' before the order is stored, so a refused one stores nothing.
         If CheckBox1.Checked = True Then
 
             If txtTotalAbono.Text <> "" Then
-                ' The order is stored above, before the deposit is checked, so it already exists
-                ' when either error message below is shown.
-                If (Double.Parse(txtTotalAbono.Text.ToString.Replace(",", "."))) <= (Double.Parse(Me.lblTotalPagar.Text.ToString.Replace(",", "."))) Then
+                If (Double.Parse(txtTotalAbono.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)) <= (Double.Parse(Me.lblTotalPagar.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)) Then
                     Dim montoabono As Double
 
                     ' A deposit counts as full payment ("PAGO") when nothing remains or it equals
@@ -39,6 +36,8 @@ Partial Public Class Ingresos
                         montoabono = txtTotalAbono.Text
                     End If
 
+                    lblid.Text = ingresaorden()
+                    If lblid.Text = "0" Then Return
 
                     objOrden.modificaOrdenCobrar(lblid.Text, descuento, Me.lblTotalPagar.Text, mp, concepto, montoabono)
                     objOrden.abonoOrden(lblid.Text, montoabono, mp)
@@ -66,8 +65,10 @@ Partial Public Class Ingresos
         Else
 
             concepto = "PAGO"
-            objOrden.modificaOrdenCobrar(lblid.Text, descuento, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", ".")), mp, "PAGO", 0)
-            objOrden.abonoOrden(lblid.Text, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", ".")), mp)
+            lblid.Text = ingresaorden()
+            If lblid.Text = "0" Then Return
+            objOrden.modificaOrdenCobrar(lblid.Text, descuento, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), mp, "PAGO", 0)
+            objOrden.abonoOrden(lblid.Text, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), mp)
             ' Only the full-payment branch sends the order to the remote server or emails the
             ' customer.
             If SENDREMOTE Then
@@ -127,7 +128,7 @@ Partial Public Class Ingresos
     ''' <summary>
     ''' Header fields come from the first row, so dt must hold at least one row; every row of dt
     ''' also becomes one entry in "detalle". Numeric fields are written without quotes, so those
-    ''' columns must hold numbers.
+    ''' columns must hold numbers; the typed texts (ticket, comments) are escaped.
     ''' </summary>
     Private Function getDataJson(ByVal dt As DataTable, ByVal pagoorden As DataTable) As String
         Dim numreg As Integer = 0
@@ -135,11 +136,11 @@ Partial Public Class Ingresos
         jsonstring = jsonstring + "{"
         jsonstring += """rut_suc"":" & """" & RUTREMOTE & """" & ",""IDOperacion"":" & dt.Rows(0).Item("IDOperacion") & ",""IDUsuario"":" & dt.Rows(0).Item("IDUsuario") & ","
         jsonstring += """IDCliente"":" & dt.Rows(0).Item("IDCliente") & ",""IDEstado"":" & dt.Rows(0).Item("IDEstado") & ",""CodigoCaja"":" & dt.Rows(0).Item("CodigoCaja") & ","
-        jsonstring += """TICKET"":""" & dt.Rows(0).Item("TICKET") & """" & ",""Total"":" & getValueDecimalSeparator(dt.Rows(0).Item("Total")) & ",""Abono"":" & getValueDecimalSeparator(dt.Rows(0).Item("Abono")) & ","
+        jsonstring += """TICKET"":" & JsonHelper.JsonSerializer(dt.Rows(0).Item("TICKET") & "") & ",""Total"":" & getValueDecimalSeparator(dt.Rows(0).Item("Total")) & ",""Abono"":" & getValueDecimalSeparator(dt.Rows(0).Item("Abono")) & ","
         jsonstring += """Saldo"":" & getValueDecimalSeparator(dt.Rows(0).Item("Saldo")) & ",""FechaOperacion"":" & """" & dt.Rows(0).Item("FechaOperacion") & """" & ",""TotalSDcto"":" & getValueDecimalSeparator(dt.Rows(0).Item("TotalSDcto")) & ","
         jsonstring += """Descuento"":" & getValueDecimalSeparator(dt.Rows(0).Item("Descuento")) & ",""IDMedioPago"":" & dt.Rows(0).Item("IDMedioPago") & ",""FechaPago"":" & """" & dt.Rows(0).Item("FechaPago") & """" & ","
         jsonstring += """FechaSalida"":" & """" & dt.Rows(0).Item("FechaSalida") & """" & ",""TICKET2"":" & """" & dt.Rows(0).Item("TICKET2") & """" & ",""FechaEntrega"":" & """" & dt.Rows(0).Item("FechaEntrega") & """" & ","
-        jsonstring += """comentario"":" & """" & dt.Rows(0).Item("comentario") & """" & ",""FechaListo"":" & """" & dt.Rows(0).Item("FechaListo") & """" & ","
+        jsonstring += """comentario"":" & JsonHelper.JsonSerializer(dt.Rows(0).Item("comentario") & "") & ",""FechaListo"":" & """" & dt.Rows(0).Item("FechaListo") & """" & ","
 
         jsonstring += """detalle"":["
         For Each f As DataRow In dt.Rows
@@ -147,7 +148,7 @@ Partial Public Class Ingresos
             jsonstring += "{"
             jsonstring += """IDProducto"":" & f("IDProducto") & ",""Cantidad"":" & f("Cantidad") & ","
             jsonstring += """Subtotal"":" & getValueDecimalSeparator(f("Subtotal")) & ",""Unidad"":" & """" & f("Unidad") & """" & ","
-            jsonstring += """Comentario"":" & """" & f("comentariolinea") & """" & ",""Grupo"":" & """" & f("Grupo") & """"
+            jsonstring += """Comentario"":" & JsonHelper.JsonSerializer(f("comentariolinea") & "") & ",""Grupo"":" & """" & f("Grupo") & """"
             jsonstring += "}"
             ' Writes a comma after every element except the last; an empty table gives [].
             If numreg <> dt.Rows.Count Then
@@ -280,13 +281,14 @@ Partial Public Class Ingresos
     End Sub
 
     Private Sub txtdescuento_TextChanged(sender As Object, e As EventArgs) Handles txtdescuento.TextChanged
-        If txtdescuento.Text <> "0" And txtdescuento.Text <> "" Then
+        Dim porcentaje As Double
+        If txtdescuento.Text <> "0" And Double.TryParse(txtdescuento.Text, porcentaje) Then
             ' The discount is a percentage of the undiscounted total. Example: 200 with 10 gives
             ' 180. Saldo follows the new total.
-            lblTotalPagar.Text = dosDecimales(Convert.ToDouble(lbltotalsdcto.Text) - Convert.ToDouble(lbltotalsdcto.Text) * (Convert.ToDouble(txtdescuento.Text) / 100))
+            lblTotalPagar.Text = dosDecimales(Convert.ToDouble(lbltotalsdcto.Text) - Convert.ToDouble(lbltotalsdcto.Text) * (porcentaje / 100))
             lblsaldo.Text = lblTotalPagar.Text
         Else
-            ' An empty or "0" discount restores the undiscounted total.
+            ' An empty, "0" or non-numeric discount restores the undiscounted total.
             lblTotalPagar.Text = lbltotalsdcto.Text
             lblsaldo.Text = lbltotalsdcto.Text
         End If

@@ -36,7 +36,7 @@ CREATE TABLE operarios (IDOperario INTEGER PRIMARY KEY AUTOINCREMENT, Rut nvarch
 CREATE TABLE operario_categoria (IDOpCategoria INTEGER PRIMARY KEY AUTOINCREMENT, IDCategoria int, IDOperario int);
 
 CREATE TABLE operario_categoria_bono (IDOpCategoriaBono INTEGER PRIMARY KEY AUTOINCREMENT, IDCategoria int NOT NULL,
-  IDOperario int NOT NULL, Porcentaje int NOT NULL);
+  IDOperario int NOT NULL, Porcentaje int NOT NULL, UNIQUE (IDCategoria, IDOperario));
 
 CREATE TABLE categoria_producto (IDCategoria INTEGER PRIMARY KEY AUTOINCREMENT, Descripcion nvarchar(100) NOT NULL COLLATE NOCASE,
   Estado int NOT NULL DEFAULT 1);

@@ -8,14 +8,14 @@ Public Class clsConexion
     End Function
     ''' <summary>
     ''' If the temporary file exists, it replaces the database: the main file is deleted first, then
-    ''' the temporary one is moved into its place. This runs on every new clsConexion. DeleteFile
-    ''' throws when the main file is absent.
+    ''' the temporary one is moved into its place. This runs on every new clsConexion. A missing
+    ''' main file is not deleted, so the temporary one still moves into its place.
     ''' </summary>
     Public Sub New()
         Dim BD As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Solfeno\bdpventlavan.sdf"
         Dim BDTmp As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Solfeno\bdpventlavanTmp.sdf"
         If My.Computer.FileSystem.FileExists(BDTmp) Then
-            My.Computer.FileSystem.DeleteFile(BD)
+            If My.Computer.FileSystem.FileExists(BD) Then My.Computer.FileSystem.DeleteFile(BD)
             My.Computer.FileSystem.MoveFile(BDTmp, BD)
         End If
         _c = New SqlCeConnection("Data Source=" & BD & "; Encrypt Database=True; File Mode=Read Write;Persist Security Info=False;   Password=CHANGE_ME")

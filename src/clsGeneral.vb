@@ -1,4 +1,4 @@
-Imports TelvaRa.ModuleGeneral
+﻿Imports TelvaRa.ModuleGeneral
 Imports System.Data.SqlServerCe
 Imports System.IO
 Imports System.Net
@@ -190,7 +190,7 @@ Public Class clsGeneral
             Return False
         End Try
     End Function
-    Public Function cierraCaja(ByVal total As Integer, ByVal ventas As Integer, ByVal anotacion As String, Optional ByVal fecha As String = "getdate()", Optional ByVal codigo As String = "") As Boolean
+    Public Function cierraCaja(ByVal total As Double, ByVal ventas As Integer, ByVal anotacion As String, Optional ByVal fecha As String = "getdate()", Optional ByVal codigo As String = "") As Boolean
         If codigo = "" Then
             codigo = CODIGOCAJAOPERACION
         End If
@@ -199,10 +199,13 @@ Public Class clsGeneral
         Dim listacajas As DataTable = listaCajaAbierta()
         Dim resp As Boolean
         Dim respActualiza As Boolean
+        Dim respSubtotales As Boolean = True
         For Each rowcaja As DataRow In listacajas.Rows
             If rowcaja("Item") <> "ABRIR" And rowcaja("Item") <> "INGRESO" And rowcaja("Item") <> "RETIRO" Then
-                _query = "insert into caja_usuario(Operacion,Descripcion,Total,IDUsuario,Codigo,Abierto,Fecha) values('" & rowcaja("Item") & "','','" & rowcaja("Total") & "'," & IDUSUARIO & "," & codigo & ",0," & fecha & ")"
+                _query = "insert into caja_usuario(Operacion,Descripcion,Total,IDUsuario,Codigo,Abierto,Fecha) values(@item,'',@total," & IDUSUARIO & "," & codigo & ",0," & fecha & ")"
                 cmd = New SqlCeCommand(_query, oBcn._cnn)
+                cmd.Parameters.AddWithValue("@item", rowcaja("Item"))
+                cmd.Parameters.AddWithValue("@total", rowcaja("Total"))
                 Try
                     If oBcn._cnn.State = 0 Then
                         oBcn._cnn.Open()
@@ -211,12 +214,14 @@ Public Class clsGeneral
                     resp = True
                 Catch ex As Exception
                     resp = False
+                    respSubtotales = False
                 End Try
             End If
         Next
-        _query = "insert into caja_usuario(Operacion,Descripcion,Total,IDUsuario,Codigo,Abierto,Fecha) values('CERRAR',@anotacion,'" & total & "'," & IDUSUARIO & "," & codigo & ",0," & fecha & ")"
+        _query = "insert into caja_usuario(Operacion,Descripcion,Total,IDUsuario,Codigo,Abierto,Fecha) values('CERRAR',@anotacion,@total," & IDUSUARIO & "," & codigo & ",0," & fecha & ")"
         cmd = New SqlCeCommand(_query, oBcn._cnn)
         cmd.Parameters.AddWithValue("@anotacion", If(anotacion, ""))
+        cmd.Parameters.AddWithValue("@total", total)
         Try
             If oBcn._cnn.State = 0 Then
                 oBcn._cnn.Open()
@@ -240,7 +245,7 @@ Public Class clsGeneral
                 respActualiza = False
             End Try
         End If
-        Return resp
+        Return respActualiza And respSubtotales
     End Function
     Public Function ingresaDineroCaja(ByVal dinero As Double, ByVal anotacion As String) As Boolean
         Dim newdinero As String = dosDecimales(dinero)
@@ -510,8 +515,7 @@ Public Class clsGeneral
     Public Function desactivaIdentity(ByVal table As String) As Boolean
         Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         Try
-            ejecutaQuery("SET IDENTITY_INSERT [" & table & "] ON; ")
-            Return True
+            Return ejecutaQuery("SET IDENTITY_INSERT [" & table & "] ON; ")
         Catch ex As Exception
             Return False
         End Try
@@ -519,8 +523,7 @@ Public Class clsGeneral
     Public Function activaIdentity(ByVal table As String) As Boolean
         Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         Try
-            ejecutaQuery("SET IDENTITY_INSERT [" & table & "]  OFF; ")
-            Return True
+            Return ejecutaQuery("SET IDENTITY_INSERT [" & table & "]  OFF; ")
         Catch ex As Exception
             Return False
         End Try
@@ -588,7 +591,7 @@ Public Class clsGeneral
                     datain = datain.Replace("{final}", "LAVANDERIA MODELO")
                 End If
                 Dim request As WebRequest = WebRequest.Create(New Uri(My.Settings.UrlEmail))
-                Dim data As String = "{""smtp_host"":""" & server & """,""smpt_port"":""" & port & """,""smtp_user"":""" & us & """,""smtp_pass"":""" & pass & """,""name_from"":""" & ModuleGeneral.NOMBRENEGOCIO & """,""temp_email"":""" & EncodeStrToBase64(datain) & """,""email_to"":""" & para & """,""subject"":""" & asunto & """,""file_b64"":""" & filebase64 & """}"
+                Dim data As String = "{""smtp_host"":" & JsonHelper.JsonSerializer(server) & ",""smpt_port"":""" & port & """,""smtp_user"":" & JsonHelper.JsonSerializer(us) & ",""smtp_pass"":" & JsonHelper.JsonSerializer(pass) & ",""name_from"":" & JsonHelper.JsonSerializer(ModuleGeneral.NOMBRENEGOCIO) & ",""temp_email"":""" & EncodeStrToBase64(datain) & """,""email_to"":" & JsonHelper.JsonSerializer(para) & ",""subject"":" & JsonHelper.JsonSerializer(asunto) & ",""file_b64"":""" & filebase64 & """}"
                 Dim uri_b64 As String = EncodeStrToBase64(data)
                 Dim dataJson As String = "{""data"":""" & uri_b64 & """}"
                 Dim byteArray As Byte() = Encoding.UTF8.GetBytes(dataJson)
@@ -605,6 +608,7 @@ Public Class clsGeneral
                     Dim response As WebResponse = request.GetResponse
                     Dim reader As New StreamReader(response.GetResponseStream())
                     responseData = reader.ReadToEnd
+                    response.Close()
                     Dim json As New JsonHelper()
 
                     Dim _nobj As NResponse = JsonHelper.JsonDeserialize(Of NResponse)(responseData)
@@ -644,6 +648,7 @@ Public Class clsGeneral
             Do While objReader.Peek() <> -1
                 strContent = strContent + objReader.ReadLine + vbNewLine
             Loop
+            objReader.Close()
         Else
             MessageBox.Show("File Does Not Exist " + Directory.GetCurrentDirectory())
         End If

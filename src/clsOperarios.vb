@@ -21,10 +21,10 @@ Public Class clsOperarios
         Dim dtt As New DataTable
         Dim AddWhere As String = ""
         If run <> "" Then
-            AddWhere &= " AND Rut=@run;"
+            AddWhere &= " AND Rut=@run"
         End If
         If nombre <> "" Then
-            AddWhere &= " AND lower(Nombre) like lower(@nombre);"
+            AddWhere &= " AND lower(Nombre) like lower(@nombre)"
         End If
         ' "where 1=1" lets each optional filter be appended with a leading AND.
         _query = "select IDOperario,case when Rut is null then '' else Rut end as Identificacion,Nombre,case when Ciudad is null then '' else Ciudad  end  as Ciudad,Telefono,case when Direccion is null then '' else Direccion end  as Direccion FROM Operarios where 1=1 " & AddWhere
@@ -270,8 +270,8 @@ Public Class clsOperarios
     End Function
 
     ''' <summary>
-    ''' Adds a percentage row for a worker and family. Nothing here prevents a second row for the
-    ''' same pair.
+    ''' Adds a percentage row for a worker and family. A second row for the same pair is refused
+    ''' by the table's unique key, and False is returned.
     ''' </summary>
     Function insertaPorcentajeOperario(idfamilia As Integer, idoperario As Integer, porcentaje As Integer) As Boolean
         _query = "insert into operario_categoria_bono (IDCategoria,IDOperario,Porcentaje)values('" & idfamilia & "','" & idoperario & "','" & porcentaje & "')"
@@ -322,9 +322,9 @@ Public Class clsOperarios
     Function trabajoPorAsignar(idoperacion As Integer) As DataTable
         Dim dtt As New DataTable
         ' Remaining is computed per product and group. If 10 are ordered and 4 are assigned, 6
-        ' remain. VU is the unit value, so a subtotal of 5000 over 4 items gives 1250. Subtotal
-        ' and Cantidad are in the inner GROUP BY, so lines with different unit values stay
-        ' separate.
+        ' remain. VU is the unit value, so a subtotal of 5000 over 4 items gives 1250. VU is in
+        ' the inner GROUP BY, so lines with different unit values stay separate and lines of one
+        ' unit value are summed.
         _query = " select * from( " & _
                     " select t1.IDOperacion,t1.Producto,t1.Categoria,t1.Familia,t1.Cantidad- (case when t0.CantidadHace is null then 0 else t0.CantidadHace end) as Cantidad,t1.IDProducto,t1.IDSubCategoria,t1.IDCategoria,t1.VU,t1.Grupo  " & _
                     " from( " & _
@@ -333,7 +333,7 @@ Public Class clsOperarios
                     " inner join subcategoria_producto scp on scp.IDSubCategoria=p.IDSubCategoria " & _
                     " inner join categoria_producto cp on scp.IDCategoria=cp.IDCategoria " & _
                     " where(opd.IDOperacion = " & idoperacion & ") " & _
-                    " group by opd.IDOperacion,p.Nombre,scp.Descripcion, cp.Descripcion,p.IDProducto,scp.IDSubCategoria, cp.IDCategoria,opd.Subtotal,opd.Cantidad,opd.Grupo" & _
+                    " group by opd.IDOperacion,p.Nombre,scp.Descripcion, cp.Descripcion,p.IDProducto,scp.IDSubCategoria, cp.IDCategoria,opd.Subtotal/opd.Cantidad,opd.Grupo" & _
                     " ) as t1 " & _
                     " left join (select sum(ta.CantidadHace) as CantidadHace,ta.IDCategoria,ta.IDProducto,ta.IDOperacion,ta.Grupo from trabajos_asignacion ta where ta.IDOperacion=" & idoperacion & "  AND ta.Eliminado=0 group by ta.IDCategoria,ta.IDProducto,ta.IDOperacion,ta.Grupo ) as t0 " & _
                     " on t1.IDOperacion=t0.IDOperacion AND t1.IDProducto=t0.IDProducto AND t1.Grupo=t0.Grupo " & _
@@ -350,7 +350,7 @@ Public Class clsOperarios
     ''' comes from ModuleGeneral.IDUSUARIO.
     ''' </summary>
     Function insertaOperarioAsignacion(idproducto As Integer, idoperario As Integer, idoperacion As Integer, cantidad As Integer, fecha As String, idCategoria As Integer, valueNew As Double, grupo As Integer) As Boolean
-        _query = "insert into trabajos_asignacion(IDOperacion,IDProducto,IDOperario,CantidadHace,Modificable,Fecha,IDUsuarioAsigna,IDCategoria,EstadoPagoOp,ValorNew,Grupo)values('" & idoperacion & "','" & idproducto & "','" & idoperario & "','" & cantidad & "',1,@fecha,'" & ModuleGeneral.IDUSUARIO & "','" & idCategoria & "','Pendiente','" & valueNew & "','" & grupo & "')"
+        _query = "insert into trabajos_asignacion(IDOperacion,IDProducto,IDOperario,CantidadHace,Modificable,Fecha,IDUsuarioAsigna,IDCategoria,EstadoPagoOp,ValorNew,Grupo)values('" & idoperacion & "','" & idproducto & "','" & idoperario & "','" & cantidad & "',1,@fecha,'" & ModuleGeneral.IDUSUARIO & "','" & idCategoria & "','Pendiente','" & valueNew.ToString.Replace(",", ".") & "','" & grupo & "')"
         Dim cmd As New SqlServerCe.SqlCeCommand(_query, oBcn._cnn)
         cmd.Parameters.AddWithValue("@fecha", If(fecha, ""))
         Try

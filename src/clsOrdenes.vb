@@ -23,7 +23,7 @@ Public Class clsOrdenes
             End If
 
             _query = "insert into operacion_prenda(IDCliente,IDUsuario,IDEstado,CodigoCaja,TICKET,Total,Abono,Saldo,FechaOperacion,IDMedioPago,TotalSDcto,TICKET2,FechaEntrega,comentario) " & _
-                 " values(" & idcliente & "," & idusuario & ",1, " & CODIGOCAJAOPERACION & ",@ticket,'" & nuevototal & "'," & abono & "," & saldo & ",getdate()," & medioPago & ",'" & nuevototal & "','',@fechaentrega ,@comentario)"
+                 " values(" & idcliente & "," & idusuario & ",1, " & CODIGOCAJAOPERACION & ",@ticket,'" & nuevototal & "'," & abono.ToString.Replace(",", ".") & "," & saldo.ToString.Replace(",", ".") & ",getdate()," & medioPago & ",'" & nuevototal & "','',@fechaentrega ,@comentario)"
 
 
             Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
@@ -37,6 +37,7 @@ Public Class clsOrdenes
                 _idOperacion = IDOperacion
 
                 If insertaDetalleOperacionPrenda(IDOperacion, frmFrom) = False Then
+                    eliminaOperacion(IDOperacion)
                     Exit Try
                 End If
 
@@ -109,7 +110,7 @@ Public Class clsOrdenes
             End If
 
         Catch ex As Exception
-            resultado = True
+            resultado = False
         End Try
         Return resultado
     End Function
@@ -738,7 +739,7 @@ Public Class clsOrdenes
                 oBcn._cnn.Open()
             End If
 
-            _query = "update operacion_prenda set TotalSDcto=TotalSDcto-" & total & ",Total=Total-" & total & " where IDOperacion=" & operacion
+            _query = "update operacion_prenda set TotalSDcto=TotalSDcto-" & total.ToString.Replace(",", ".") & ",Total=Total-" & total.ToString.Replace(",", ".") & " where IDOperacion=" & operacion
 
             Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
             If cmd.ExecuteNonQuery < 1 Then
@@ -847,7 +848,7 @@ Public Class clsOrdenes
                 oBcn._cnn.Open()
             End If
 
-            _query = "update operacion_prenda_bono_descuento set Descuento=" & descuento & ",Comentario=@comentario" & _
+            _query = "update operacion_prenda_bono_descuento set Descuento=" & descuento.ToString.Replace(",", ".") & ",Comentario=@comentario" & _
            " where IDOperacion=" & idoperacion & _
            " AND IDCategoria=" & idcategoria & _
            " AND IDProducto=" & idproducto & " AND Grupo=" & grupo
@@ -869,7 +870,7 @@ Public Class clsOrdenes
                 oBcn._cnn.Open()
             End If
 
-            _query = "insert into operacion_prenda_bono_descuento(IDCategoria,IDOperacion,Comentario,Descuento,IDProducto,Grupo) values(" & idcategoria & "," & idoperacion & ",@comentario," & descuento & "," & idproducto & "," & grupo & ")"
+            _query = "insert into operacion_prenda_bono_descuento(IDCategoria,IDOperacion,Comentario,Descuento,IDProducto,Grupo) values(" & idcategoria & "," & idoperacion & ",@comentario," & descuento.ToString.Replace(",", ".") & "," & idproducto & "," & grupo & ")"
 
             Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
             cmd.Parameters.AddWithValue("@comentario", If(comentario, ""))

@@ -215,7 +215,7 @@ Public Class clsProductos
         Dim cmmd As SqlCeDataAdapter
         Dim tabla As New DataTable
         ' The product with the highest IDProducto.
-        _query = "select top(1) IDProducto,EAN,P.Descripcion from productos order by IDProducto DESC  "
+        _query = "select top(1) IDProducto,EAN,P.Descripcion from productos P order by IDProducto DESC  "
         cmmd = New SqlCeDataAdapter(_query, oBcn._cnn)
         cmmd.Fill(tabla)
         Return tabla

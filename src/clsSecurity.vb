@@ -19,7 +19,7 @@ Public Class clsSecurity
             da.Fill(dt)
             Return True
         Catch ex As Exception
-            __cnn.Close()
+            If __cnn IsNot Nothing Then __cnn.Close()
             Return False
         End Try
     End Function

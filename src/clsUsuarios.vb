@@ -26,7 +26,7 @@ Public Class clsUsuarios
 
     Function validaAdmin(ByVal login As String, pass As String, idtienda As Integer) As Boolean
         Dim da As SqlCeDataAdapter, dt As New DataTable
-        _query = "select Perfil from usuarios where Cuenta=@login AND CONVERT(aes_decrypt(FROM_BASE64(Password),'CLAVE_AES') USING utf8)=@pass"
+        _query = "select IDPerfil as Perfil from usuarios where Cuenta=@login AND Cast(Password As nvarchar(255))=@pass"
         da = New SqlCeDataAdapter(_query, oBcn._cnn)
         da.SelectCommand.Parameters.AddWithValue("@login", If(login, ""))
         da.SelectCommand.Parameters.AddWithValue("@pass", If(pass, ""))

@@ -107,7 +107,7 @@ Public Class frmCategoriaProductos
     End Sub
 
     Private Sub btnEliminar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
-        If lblID.Text <> "" Then
+        If lblID.Text <> "0" Then
             If MessageBox.Show("Está seguro de eliminar " + lblElimina.Text + " ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then Exit Sub
             If objProductos.eliminaCategoria(lblID.Text) Then
                 If SENDREMOTE Then
@@ -116,6 +116,7 @@ Public Class frmCategoriaProductos
                     par.id = lblID.Text
                     callSendData(par)
                 End If
+                lblID.Text = "0"
                 MessageBox.Show("Eliminado correctamente", "Sistema")
                 llenaTreeview()
             Else
@@ -156,7 +157,7 @@ Public Class frmCategoriaProductos
             getDataJson &= """IDCategoria"":" & id & ""
         Else
             ' Other methods need dt to have at least one row, or Rows(0) throws.
-            getDataJson += """IDCategoria"":" & dt.Rows(0).Item("IDCategoria") & ",""Descripcion"":""" & dt.Rows(0).Item("Descripcion") & """,""Estado"":""" & dt.Rows(0).Item("Estado") & """"
+            getDataJson += """IDCategoria"":" & dt.Rows(0).Item("IDCategoria") & ",""Descripcion"":" & JsonHelper.JsonSerializer(dt.Rows(0).Item("Descripcion")) & ",""Estado"":""" & dt.Rows(0).Item("Estado") & """"
         End If
         getDataJson &= "}"
     End Function

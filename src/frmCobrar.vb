@@ -68,14 +68,14 @@ Public Class frmCobrar
     ''' </summary>
     Private Sub payment(ByVal mp As Integer)
         Dim porcdcto As Double
-        ' An empty discount leaves porcdcto at 0.
+        ' An empty or non-numeric discount leaves porcdcto at 0.
         If txtdescuento.Text <> "" Then
-            porcdcto = txtdescuento.Text
+            Double.TryParse(txtdescuento.Text, porcdcto)
         End If
         If CheckBox1.Checked = True Then
             ' Commas become dots before parsing. A deposit is accepted only if it does not exceed
             ' the discounted total.
-            If txtTotalAbono.Text <> "" AndAlso Double.Parse(txtTotalAbono.Text.ToString().Replace(",", ".")) <= Double.Parse(lblTotalPagar.Text.ToString().Replace(",", ".")) Then
+            If txtTotalAbono.Text <> "" AndAlso Double.Parse(txtTotalAbono.Text.ToString().Replace(",", "."), Globalization.CultureInfo.InvariantCulture) <= Double.Parse(lblTotalPagar.Text.ToString().Replace(",", "."), Globalization.CultureInfo.InvariantCulture) Then
                 Dim imprimirtotalabono As Double
                 ' A deposit that clears the order still counts as PAGO. That happens when nothing
                 ' remains (e.g. 8500 total, 8500 deposit, restante "0") or when it equals the
@@ -204,11 +204,12 @@ Public Class frmCobrar
     End Sub
 
     Private Sub txtdescuento_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdescuento.TextChanged
-        ' "0" or an empty discount restores the undiscounted total.
-        If txtdescuento.Text <> "0" And txtdescuento.Text <> "" Then
+        ' "0", an empty or a non-numeric discount restores the undiscounted total.
+        Dim porcentaje As Double
+        If txtdescuento.Text <> "0" And Double.TryParse(txtdescuento.Text, porcentaje) Then
             ' For example, 10000 with 15% gives 10000 - 1500 = 8500. The pending balance mirrors
             ' the new total.
-            Me.lblTotalPagar.Text = dosDecimales((Convert.ToDouble(lbltotalsdcto.Text) - (Convert.ToDouble(lbltotalsdcto.Text) * (Convert.ToDouble(txtdescuento.Text) / 100))))
+            Me.lblTotalPagar.Text = dosDecimales((Convert.ToDouble(lbltotalsdcto.Text) - (Convert.ToDouble(lbltotalsdcto.Text) * (porcentaje / 100))))
             Me.lblsaldo.Text = lblTotalPagar.Text
         Else
             Me.lblTotalPagar.Text = lbltotalsdcto.Text
@@ -382,13 +383,18 @@ Public Class frmCobrar
     End Sub
 
     Private Sub txtTotalAbono_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTotalAbono.TextChanged
-        If txtTotalAbono.Text <> "" Then
-            ' The difference is computed from the two texts with implicit conversion. For example,
-            ' 8500 - 3000 gives 2500, and an exact deposit gives "0".
-            lblrestante.Text = lblTotalPagar.Text - txtTotalAbono.Text
-        Else
-            lblrestante.Text = ""
-        End If
+        Try
+            If txtTotalAbono.Text <> "" Then
+                ' The difference is computed from the two texts with implicit conversion. For
+                ' example, 8500 - 3000 gives 2500, and an exact deposit gives "0".
+                lblrestante.Text = lblTotalPagar.Text - txtTotalAbono.Text
+            Else
+                lblrestante.Text = ""
+            End If
+        Catch ex As Exception
+            ' A deposit that is no number (",", "-") is set to 0, which raises TextChanged again.
+            txtTotalAbono.Text = 0
+        End Try
     End Sub
 
     Private Sub btnBlanco_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBlanco.Click

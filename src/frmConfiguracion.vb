@@ -107,12 +107,18 @@ Public Class frmConfiguracion
             CONDICIONESNEGOCIO = txtTerminosCondiciones.Text
 
             confGeneral()
-            If LOGONEGOCIO <> "" Then
-                frmPrincipal.picbLogo.BackgroundImage = System.Drawing.Image.FromFile(LOGONEGOCIO)
-            Else
-                frmPrincipal.picbLogo.BackgroundImage = Nothing
+            Dim logoAnterior As Image = frmPrincipal.picbLogo.BackgroundImage
+            Try
+                If LOGONEGOCIO <> "" Then
+                    frmPrincipal.picbLogo.BackgroundImage = System.Drawing.Image.FromFile(LOGONEGOCIO)
+                Else
+                    frmPrincipal.picbLogo.BackgroundImage = Nothing
 
-            End If
+                End If
+                If logoAnterior IsNot Nothing Then logoAnterior.Dispose()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
             MessageBox.Show("Operación correcta", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("Falta completar", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -228,7 +234,7 @@ Public Class frmConfiguracion
             If objGeneral.sendEmail(txtServerSmpt.Text, txtPort.Text, cboEncriptacion.Text, txtemail.Text, txtPassword.Text, "Prueba email", "Prueba correcta", txtemail.Text, "", "", "", "") = True Then
 
                 lblsuccess.Text = 1
-                objGeneral.updateDatosConfiguracion(6, "Email", txtemail.Text, txtPassword.Text)
+                objGeneral.updateDatosConfiguracion(6, txtwsp.Text, txtemail.Text, txtPassword.Text)
                 MessageBox.Show("Correo validado correctamente, se le ha enviado un email de prueba", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 

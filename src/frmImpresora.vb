@@ -68,9 +68,9 @@ Public Class frmImpresora
         If e.KeyChar = Chr(13) And txtancho.Text > 0 Then
             txtalto.Focus()
         End If
-        ' Chr(0) cancels the key. This keeps codes 44 to 57 plus backspace, which lets the comma
-        ' through for the conversion below.
-        If (e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8) Or e.KeyChar = "-" Or e.KeyChar = "+" Then
+        ' Chr(0) cancels the key. This keeps codes 44 to 57 but the minus and slash, plus
+        ' backspace, which lets the comma through for the conversion below.
+        If (e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8) Or e.KeyChar = "-" Or e.KeyChar = "+" Or e.KeyChar = "/" Then
             e.KeyChar = Chr(0)
         End If
         'Si el caracter ingresado es ","(coma) se convierte a "."(punto)  
@@ -83,14 +83,14 @@ Public Class frmImpresora
     End Sub
 
     Private Sub txtalto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtalto.KeyPress
-        If txtalto.Text = "" Then
+        If txtalto.Text = "" And e.KeyChar = Chr(13) Then
             Exit Sub
         End If
 
-        If e.KeyChar = Chr(13) And txtalto.Text > 0 Then
+        If e.KeyChar = Chr(13) And Val(txtalto.Text) > 0 Then
             btnGuardarconf.Focus()
         End If
-        If (e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8) Or e.KeyChar = "-" Or e.KeyChar = "+" Then
+        If (e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8) Or e.KeyChar = "-" Or e.KeyChar = "+" Or e.KeyChar = "/" Then
             e.KeyChar = Chr(0)
         End If
         'Si el caracter ingresado es ","(coma) se convierte a "."(punto)  

@@ -126,7 +126,7 @@ Public Class frmListaIngresos
             estado = 4
         ElseIf cboEstado.SelectedItem = "Vencidos" Then
             estado = 5
-        ElseIf cboEstado.SelectedItem = "Por vencer" Then
+        ElseIf cboEstado.SelectedItem = "Por Vencer" Then
             estado = 6
 
         End If
@@ -234,7 +234,7 @@ Public Class frmListaIngresos
                 dgvDetalleIngresos.Rows(arrayNewGroup(lNroOrden)).Cells(2).Style.ForeColor = Color.SaddleBrown
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub btnEliminarIngreso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarIngreso.Click
@@ -268,11 +268,11 @@ Public Class frmListaIngresos
             Exit Sub
         End If
         Try
-            Dim ID As Integer = dgvDetalleIngresos.Item(6, dgvDetalleIngresos.CurrentRow.Index).Value
+            Dim ID As Integer = dgvDetalleIngresos.Item(8, dgvDetalleIngresos.CurrentRow.Index).Value
             Dim totalSdcto As Double = dgvDetalleIngresos.Item(5, dgvDetalleIngresos.CurrentRow.Index).Value
-            Dim result As MsgBoxResult = MessageBox.Show("Está seguro que desea eliminar item detalle de producto " & dgvDetalleIngresos.Item(7, dgvDetalleIngresos.CurrentRow.Index).Value & "  ?.Esta operación no tiene opción de volver atrás", "Sistema", MessageBoxButtons.OKCancel, MessageBoxIcon.Error)
+            Dim result As MsgBoxResult = MessageBox.Show("Está seguro que desea eliminar item detalle de producto " & dgvDetalleIngresos.Item(9, dgvDetalleIngresos.CurrentRow.Index).Value & "  ?.Esta operación no tiene opción de volver atrás", "Sistema", MessageBoxButtons.OKCancel, MessageBoxIcon.Error)
             If result = MsgBoxResult.Ok Then
-                If objOrden.eliminaOperacionDetallexprod(ID, dgvDetalleIngresos.Item(7, dgvDetalleIngresos.CurrentRow.Index).Value, totalSdcto) Then
+                If objOrden.eliminaOperacionDetallexprod(ID, dgvDetalleIngresos.Item(9, dgvDetalleIngresos.CurrentRow.Index).Value, totalSdcto) Then
                     filtrovarios()
                 Else
                     MessageBox.Show("Hubo un problema en eliminar, inténtelo mas tarde", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -483,7 +483,7 @@ Public Class frmListaIngresos
                     frmProgress.ProgressBar1.Value = i + 1
                 Next
                 oSheet.Range("A1", "N" & (dataExport.Rows.Count + 1)).Borders.LineStyle = Excel.XlLineStyle.xlContinuous
-                oSheet.Range("A1:N" & dataExport.Rows.Count).Columns.AutoFit()
+                oSheet.Range("A1:N" & (dataExport.Rows.Count + 1)).Columns.AutoFit()
                 oXL.DisplayAlerts = False
                 oWB.SaveAs(rutaGuardar, Excel.XlFileFormat.xlOpenXMLWorkbook, , , , , Excel.XlSaveAsAccessMode.xlNoChange, Excel.XlSaveConflictResolution.xlLocalSessionChanges)
                 oWB.Close()
@@ -578,7 +578,7 @@ Public Class frmListaIngresos
                 Next
                 oSheet.Range("A1", "S" & (dataExport.Rows.Count + 1)).Borders.LineStyle = Excel.XlLineStyle.xlContinuous
 
-                oSheet.Range("A1:S" & dataExport.Rows.Count).Columns.AutoFit()
+                oSheet.Range("A1:S" & (dataExport.Rows.Count + 1)).Columns.AutoFit()
                 oXL.DisplayAlerts = False
                 oWB.SaveAs(rutaGuardar, Excel.XlFileFormat.xlOpenXMLWorkbook, , , , , Excel.XlSaveAsAccessMode.xlNoChange, Excel.XlSaveConflictResolution.xlLocalSessionChanges)
                 oWB.Close()
@@ -746,7 +746,7 @@ Public Class frmListaIngresos
                 Next
                 oSheet.Range("A3", "R" & (dataExport.Rows.Count + 3)).Borders.LineStyle = Excel.XlLineStyle.xlContinuous
 
-                oSheet.Range("A3:R" & dataExport.Rows.Count).Columns.AutoFit()
+                oSheet.Range("A3:R" & (dataExport.Rows.Count + 3)).Columns.AutoFit()
                 oXL.DisplayAlerts = False
                 oSheet.PageSetup.Orientation = Excel.XlPageOrientation.xlLandscape
 
@@ -764,6 +764,10 @@ Public Class frmListaIngresos
         End If
     End Sub
     Private Sub CambiarFechaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CambiarFechaToolStripMenuItem.Click
+        If dgvIngresos.CurrentRow Is Nothing Then
+            MessageBox.Show("Seleccione ingreso  que desea modificar", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         frmCambiarFecha.Show()
         frmCambiarFecha.Focus()
         frmCambiarFecha.lblId.Text = dgvIngresos.Item(0, dgvIngresos.CurrentRow.Index).Value
@@ -1003,7 +1007,7 @@ Public Class frmListaIngresos
                 Next
                 oSheet.Range("A3", "R" & (dataExport.Rows.Count + 3)).Borders.LineStyle = Excel.XlLineStyle.xlContinuous
 
-                oSheet.Range("A3:R" & dataExport.Rows.Count).Columns.AutoFit()
+                oSheet.Range("A3:R" & (dataExport.Rows.Count + 3)).Columns.AutoFit()
                 oXL.DisplayAlerts = False
                 oSheet.PageSetup.Orientation = Excel.XlPageOrientation.xlLandscape
 

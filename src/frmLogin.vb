@@ -76,6 +76,7 @@ Public Class frmLogin
                     Else
                         MessageBox.Show("Vuelva a instalar y configure correctamente")
                         btnEntrar.Enabled = False
+                        Exit Sub
                     End If
                 End If
             Else

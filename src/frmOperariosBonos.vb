@@ -1,6 +1,6 @@
 ''' <summary>
-''' Staff bonus screen. Search, export and payment all work on dataExport, which always holds the
-''' last search result.
+''' Staff bonus screen. Search, export and payment all work on dataExport, which holds the last
+''' search result until the operator changes.
 ''' </summary>
 Public Class frmOperariosBonos
     Dim objOperarios As New clsOperarios
@@ -222,7 +222,7 @@ Public Class frmOperariosBonos
                 Next fila
                 ' With 10 rows this borders A1:P11, which is the header row plus the data.
                 WorkSht.Range("A1", "P" & dataExport.Rows.Count + 1).Borders.LineStyle = Microsoft.Office.Interop.Excel.XlLineStyle.xlContinuous
-                WorkSht.Range("A1:P" & dataExport.Rows.Count).Columns.AutoFit()
+                WorkSht.Range("A1:P" & (dataExport.Rows.Count + 1)).Columns.AutoFit()
                 ' Turns off prompts so SaveAs overwrites an existing file silently.
                 ExcelAppl.DisplayAlerts = False
                 WorkBk.SaveAs(rutacompleta, Microsoft.Office.Interop.Excel.XlFileFormat.xlOpenXMLWorkbook)
@@ -278,14 +278,15 @@ Public Class frmOperariosBonos
     End Sub
 
     ''' <summary>
-    ''' Changing operator clears the grid and the totals, but dataExport still holds the last
-    ''' search.
+    ''' Changing operator clears the grid, the totals and dataExport, so export and payment wait
+    ''' for a new search.
     ''' </summary>
     Private Sub cboOperario_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOperario.SelectedIndexChanged
         lblTotalPagado.Text = 0
         lblTotalPendiente.Text = 0
         If dgvOperarioBono.Rows.Count > 0 Then
-            dgvOperarioBono.DataSource = New DataTable
+            dataExport = New DataTable
+            dgvOperarioBono.DataSource = dataExport
         End If
     End Sub
 End Class

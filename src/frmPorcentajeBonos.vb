@@ -112,10 +112,10 @@ Public Class frmPorcentajeBonos
     End Sub
 
     Private Sub txtPorcentaje_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPorcentaje.KeyPress
-        ' Setting KeyChar to Chr(0) discards the key. Minus, plus, point and comma are rejected so
-        ' no sign or decimal part can be typed, and MaxLength 3 caps the field at three
+        ' Setting KeyChar to Chr(0) discards the key. Minus, plus, point, comma and slash are
+        ' rejected so no sign or decimal part can be typed, and MaxLength 3 caps the field at three
         ' characters.
-        If ((e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8)) Or CType(e.KeyChar, String) = Chr(45) Or CType(e.KeyChar, String) = "+" Or CType(e.KeyChar, String) = "." Or CType(e.KeyChar, String) = "," Then
+        If ((e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8)) Or CType(e.KeyChar, String) = Chr(45) Or CType(e.KeyChar, String) = "+" Or CType(e.KeyChar, String) = "." Or CType(e.KeyChar, String) = "," Or CType(e.KeyChar, String) = "/" Then
             e.KeyChar = ChrW(0)
         End If
     End Sub
@@ -176,10 +176,10 @@ Public Class frmPorcentajeBonos
             cboOperario.SelectedValue = dgvPorcentajes.Item(5, dgvPorcentajes.CurrentRow.Index).Value
             txtPorcentaje.Text = dgvPorcentajes.Item(3, dgvPorcentajes.CurrentRow.Index).Value
             desabilitaCajas()
-            ' Selecting a row locks the fields; Modificar must be pressed before Guardar is
-            ' enabled again.
+            ' Selecting a row locks the fields; Modificar, for profile 1 only, must be pressed
+            ' before Guardar is enabled again.
             btnGuardar.Enabled = False
-            btnModificar.Enabled = True
+            btnModificar.Enabled = IDPERFIL = 1
         Catch ex As Exception
         End Try
     End Sub

@@ -151,7 +151,7 @@ Public Class frmProductos
                 Call listarProductos()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -383,7 +383,7 @@ Public Class frmProductos
     ''' For DELETE only id is used, giving
     ''' {"rut_suc":"…","table":"productos","method":"DELETE","IDProducto":7} for id 7. Otherwise dt
     ''' must hold at least one row. IDProducto is written as a bare number and all other fields as
-    ''' quoted strings.
+    ''' quoted strings, the name escaped.
     ''' </summary>
     Private Function getDataJson(ByVal method As String, ByVal dt As DataTable, ByVal id As Integer) As String
         Dim num As Integer = 0
@@ -395,8 +395,8 @@ Public Class frmProductos
             retorna += ("""IDProducto"":" + CStr(id) + "")
         Else
             retorna += ("""IDProducto"":" & dt.Rows(0)("IDProducto") _
-                        & ",""Nombre"":""" & dt.Rows(0)("Nombre") _
-                        & """,""Estado"":""" & dt.Rows(0)("Estado") _
+                        & ",""Nombre"":" & JsonHelper.JsonSerializer(dt.Rows(0)("Nombre")) _
+                        & ",""Estado"":""" & dt.Rows(0)("Estado") _
                         & """,""IDSubCategoria"":""" & dt.Rows(0)("IDSubCategoria") _
                         & """,""Unidad"":""" & dt.Rows(0)("Unidad") _
                         & """,""Valor"":""" & dt.Rows(0)("Valor") & """")

@@ -24,12 +24,13 @@ Public Class frmRespaldo
             Dim sArchivoAcopiar As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Solfeno\bdpventlavan.sdf"
             ' The name carries the time to the second as day-month-year-hour-minute-second, so
             ' each backup in the same folder gets its own file.
-            Dim sRutaAcopiarA As String = txtRutaRespalda.Text & "\Respaldo" & DateTime.Now.ToString("dd-MM-yyyy-HH-mm-ss") & ".sdf"
+            Dim sMarca As String = DateTime.Now.ToString("dd-MM-yyyy-HH-mm-ss")
+            Dim sRutaAcopiarA As String = txtRutaRespalda.Text & "\Respaldo" & sMarca & ".sdf"
             Try
                 ' CopyFile without overwrite throws if the target exists, so two backups within
                 ' the same second land in the Catch.
                 My.Computer.FileSystem.CopyFile(sArchivoAcopiar, sRutaAcopiarA)
-                MessageBox.Show("Respaldo correcto ha sido guardado como Respaldo" & DateTime.Now.ToString("dd-MM-yyyy-HH-mm-ss"))
+                MessageBox.Show("Respaldo correcto ha sido guardado como Respaldo" & sMarca)
                 txtRutaRespalda.Text = ""
             Catch ex As Exception
                 MessageBox.Show("Error,Verifique ruta seleccionada antes de continuar")

@@ -30,7 +30,7 @@ Public Class frmSeleccionaCliente
             frmFrom.txtDireccion.Text = dgvClientes.Item(5, dgvClientes.CurrentRow.Index).Value
             Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         
     End Sub

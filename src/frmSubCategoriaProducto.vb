@@ -141,7 +141,7 @@ Public Class frmSubCategoriaProducto
     End Sub
 
     Private Sub btnEliminar_Click(sender As System.Object, e As System.EventArgs) Handles btnEliminar.Click
-        If lblID.Text <> "" Then
+        If lblID.Text <> "0" Then
             If MessageBox.Show("Está seguro de eliminar " & lblElimina.Text & " ?", _
                             "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then
                 Exit Sub
@@ -153,6 +153,7 @@ Public Class frmSubCategoriaProducto
                     objParam.id = lblID.Text
                     Call callSendData(objParam)
                 End If
+                lblID.Text = "0"
 
                 MessageBox.Show("Eliminado correctamente", "Sistema")
                 Call llenaTreeview()
@@ -193,11 +194,11 @@ Public Class frmSubCategoriaProducto
         If method = "DELETE" Then
             data += """IDSubCategoria"":" + CStr(id) + ""
         Else
-            ' IDSubCategoria goes out as a bare number, while Descripcion, Estado and IDCategoria
-            ' go out as quoted strings.
+            ' IDSubCategoria goes out as a bare number, while Descripcion (escaped), Estado and
+            ' IDCategoria go out as quoted strings.
             data += """IDSubCategoria"":" & dt.Rows(0)("IDSubCategoria") & _
-                    ",""Descripcion"":""" & dt.Rows(0)("Descripcion") & _
-                    """,""Estado"":""" & dt.Rows(0)("Estado") & _
+                    ",""Descripcion"":" & JsonHelper.JsonSerializer(dt.Rows(0)("Descripcion")) & _
+                    ",""Estado"":""" & dt.Rows(0)("Estado") & _
                     """,""IDCategoria"":""" & dt.Rows(0)("IDCategoria") & """"
 
         End If

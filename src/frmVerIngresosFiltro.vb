@@ -104,6 +104,7 @@ Public Class frmVerIngresosFiltro
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
