@@ -87,6 +87,17 @@ Public Module Base
         Return textos
     End Function
 
+    ''' <summary>Runs accion under Chile's culture (es-CL), whose decimal separator is the comma.</summary>
+    Public Sub EnChile(ByVal accion As Action)
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-CL")
+        Try
+            accion()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
+
     ''' <summary>Runs accion answering the name InputBox with nombre and the FolderBrowserDialog with carpeta.</summary>
     Public Sub ConDialogos(ByVal carpeta As String, ByVal nombre As String, ByVal accion As Action)
         Dim t As New Timer With {.Interval = 50}

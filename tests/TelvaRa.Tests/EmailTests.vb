@@ -35,7 +35,7 @@ Public Class EmailTests
         f.txtServerSmpt.Text = "smtp.lavanderia.cl"
         f.txtPort.Text = "587"
         f.txtemail.Text = "tienda@lavanderia.cl"
-        f.txtPassword.Text = "clave"
+        f.txtPassword.Text = "cla""ve"
         Return f
     End Function
 
@@ -52,7 +52,7 @@ Public Class EmailTests
         Assert.EndsWith(vbLf & "Prueba correcta", mail)
         Dim conf = Consulta("select Param2, Param3 from configuracion where IDConfiguracion=6")
         Assert.Equal("tienda@lavanderia.cl", conf.Rows(0)("Param2"))
-        Assert.Equal("clave", conf.Rows(0)("Param3"))
+        Assert.Equal("cla""ve", conf.Rows(0)("Param3"))
     End Sub
 
     ''' <summary>"Listo" mails the customer: refused while the port and account are unset, sent once frmConfiguracion saved them.</summary>

@@ -27,6 +27,15 @@ Public Class IngresosTests
         cantidad.txtCantidad.Text = "1,5"
         cantidad.btnAceptar.PerformClick()
         Assert.Equal("4500", f.txtTotal.Text)
+        ' "-" takes one kg off the 1.5 kg line, then the half kilo left, and the line goes.
+        f.dgvOrdenes.CurrentCell = f.dgvOrdenes.Item(1, 2)
+        f.btndel.PerformClick()
+        f.btndel.PerformClick()
+        Assert.Equal({"1500", "2"}, {f.txtTotal.Text, CStr(f.dgvOrdenes.Rows.Count)})
+        CType(f.pnlProd.Controls.Find("2", True).Single(), Button).PerformClick()
+        cantidad = FormFunctions.GetFormByName(f.Name & "Cant")
+        cantidad.txtCantidad.Text = "1,5"
+        cantidad.btnAceptar.PerformClick()
         Dim nota As New frmComentarioPrenda
         nota.Show()
         nota.frmFrom = f
@@ -39,6 +48,10 @@ Public Class IngresosTests
         Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
         f.btnEfectivo.PerformClick()
         f.CheckBox1.Checked = True
+        ' A refused deposit stores no order.
+        Assert.Contains("Error, Faltan datos para abonar", ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
+        f.txtTotalAbono.Text = "5000"
+        Assert.Contains("Error, El abono no puede ser mayor al total", ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
         f.txtTotalAbono.Text = "2000"
         Assert.Contains("Ingreso correcto", ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
         f.Close()
@@ -78,6 +91,8 @@ Public Class IngresosTests
         f.txtNombre.Text = "Ana"
         f.txtTelefono.Text = "912345678"
         Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+        f.txtdescuento.Text = "5%"
+        Assert.Equal("3250", f.lblTotalPagar.Text)
         f.txtdescuento.Text = "5"
         Assert.Equal("3087.5", f.lblTotalPagar.Text)
         f.btnEfectivo.PerformClick()
@@ -90,6 +105,63 @@ Public Class IngresosTests
         Assert.Equal(3087.5, CDbl(Consulta("select Monto from operacion_prenda_pago").Rows.Cast(Of DataRow).Single()(0)))
         MONEDA = 14 : SIMBOLOM = "$" ' as the main window loads them
         Assert.Contains(New frmPrincipal().paginasImpresion(1, "PAGO", 0, "", "", False)(0), Function(l) l.Texto = "TOTAL" AndAlso l.Importe = "$ 3,087.5")
+    End Sub
+
+    ''' <summary>A product taken out of the catalogue while on the screen: no order is kept and none is reported as entered.</summary>
+    <Fact>
+    Public Sub OrdenConProductoBorradoNoSeGuarda()
+        Nueva()
+        IDUSUARIO = 1
+        Dim gen As New clsGeneral
+        CODIGOCAJAOPERACION = gen.getUltimoIDCajaOperacion()
+        Assert.True(gen.abreCaja("getdate()", ""))
+        Productos(2)
+        Dim f As New Ingresos
+        f.Show()
+        CType(f.TabControlFamilia.SelectedTab.Controls.Find("1", True).Single(), Button).PerformClick()
+        CType(f.pnlProd.Controls.Find("1", True).Single(), Button).PerformClick()
+        f.txtNombre.Text = "Ana"
+        f.txtTelefono.Text = "912345678"
+        Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+        Consulta("delete from productos where IDProducto=1")
+        f.btnEfectivo.PerformClick()
+        Assert.Equal({"Vuelva a intentarlo mas tarde,no se ha podido insertar"}, ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
+        f.Close()
+        Assert.Empty(Consulta("select * from operacion_prenda").Rows)
+        Assert.Empty(Consulta("select * from operacion_prenda_pago").Rows)
+    End Sub
+
+    ''' <summary>Under a comma-decimal culture: a deposit with decimals is taken, and closing the register stores its amounts.</summary>
+    <Fact>
+    Public Sub AbonoConComaYCierreDeCaja()
+        Nueva()
+        IDUSUARIO = 1
+        IDPERFIL = 1
+        Productos(2)
+        EnChile(Sub()
+                    Dim caja As New frmCaja
+                    caja.Show()
+                    caja.btnAbrirCaja.PerformClick()
+                    Dim f As New Ingresos
+                    f.Show()
+                    CType(f.TabControlFamilia.SelectedTab.Controls.Find("1", True).Single(), Button).PerformClick()
+                    CType(f.pnlProd.Controls.Find("1", True).Single(), Button).PerformClick()
+                    f.txtNombre.Text = "Ana"
+                    f.txtTelefono.Text = "912345678"
+                    Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+                    f.btnEfectivo.PerformClick()
+                    f.CheckBox1.Checked = True
+                    f.txtTotalAbono.Text = "1000,5"
+                    Assert.Contains("Ingreso correcto", ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
+                    f.Close()
+                    caja.actualizaGrilla()
+                    Assert.Contains("Cierre correcto", ConMensajes(Sub() caja.btnCerrarCaja.PerformClick(), DialogResult.Yes))
+                End Sub)
+        Dim op = Consulta("select Abono,Saldo from operacion_prenda").Rows(0)
+        Assert.Equal({1000.5, 499.5}, {CDbl(op("Abono")), CDbl(op("Saldo"))})
+        Dim cierre = Consulta("select Operacion,Total from caja_usuario where Abierto=0 and Operacion<>'ABRIR' order by IDCajaUsuario").Rows
+        Assert.Equal({"Efectivo", "CERRAR"}, cierre.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal({1000.5, 1000.5}, cierre.Cast(Of DataRow).Select(Function(r) CDbl(r(1))))
     End Sub
 
     <Fact>

@@ -60,7 +60,13 @@ Public Class ListaIngresosTests
         Assert.Empty(ConMensajes(Sub() pf.btnPagar.PerformClick()))
         Dim cobrar = TelvaRa.My.MyProject.Forms.frmCobrar
         Assert.Equal("1500", cobrar.lblTotalPagar.Text)
+        cobrar.txtdescuento.Text = "x"
+        Assert.Equal("1500", cobrar.lblTotalPagar.Text)
+        cobrar.txtdescuento.Text = ""
         cobrar.CheckBox1.Checked = True
+        cobrar.txtTotalAbono.Text = "-"
+        Assert.Equal({"0", "1500"}, {cobrar.txtTotalAbono.Text, cobrar.lblrestante.Text})
+        cobrar.txtTotalAbono.Text = ""
         Assert.Equal({"Error, Faltan datos para abonar"}, ConMensajes(Sub() cobrar.btnEfectivo.PerformClick()))
         cobrar.CheckBox1.Checked = False
         Assert.Equal("Ana", cobrar.lblcliente.Text)
@@ -83,6 +89,7 @@ Public Class ListaIngresosTests
         cf.dteFecha.Value = Today.AddDays(1)
         cf.btnGuardar.PerformClick()
         Assert.Empty(lista.dgvIngresos.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow))
+        Assert.Equal({"Seleccione ingreso  que desea modificar"}, ConMensajes(Sub() lista.CambiarFechaToolStripMenuItem.PerformClick()))
         lista.dteFechaDesde.Value = Today.AddDays(1)
         lista.dteFechaHasta.Value = Today.AddDays(1)
         lista.btnfiltro2.PerformClick()

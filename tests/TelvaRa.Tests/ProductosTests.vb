@@ -139,13 +139,14 @@ Public Class ProductosTests
         f.Close()
     End Sub
 
+    ''' <summary>Two lines of one garment in one group, at 1500.5 each under a comma-decimal culture: 2 of the 6 assigned, 4 left.</summary>
     <Fact>
     Public Sub TrabajoAsignadoAOperarioYQuitado()
         Nueva()
         IDUSUARIO = 1
         Catalogo("Camisa")
         Operaria()
-        Orden(1, {1, 3, 3000})
+        Orden(1, {1, 2, 3001}, {1, 4, 6002})
         Dim lista As New frmListaIngresos
         lista.Show()
         lista.frmAsignarTrabajo.PerformClick()
@@ -154,19 +155,21 @@ Public Class ProductosTests
         a.txtbuscar.Text = "OT N1"
         a.btnBuscar.PerformClick()
         a.dgvPorAsignar.CurrentCell = a.dgvPorAsignar.Rows(0).Cells(1)
-        a.AsignarToolStripMenuItem.PerformClick()
-        Dim n = Forms.frmNuevaAsignacion
-        Assert.Equal("LAVADO->CAMISAS->Camisa", n.lblTexto.Text)
-        n.cboOperario.SelectedValue = 1
-        n.numCantidad.Value = 2
-        ConMensajes(Sub() n.btnGuardar.PerformClick(), DialogResult.Yes)
-        Assert.Equal("1|1|1|1|2|1000|1|Pendiente|1|1", Fila("select IDOperacion,IDProducto,IDCategoria,IDOperario,CantidadHace,ValorNew,Grupo,EstadoPagoOp,Modificable,IDUsuarioAsigna from trabajos_asignacion"))
-        Assert.Equal(1, a.dgvPorAsignar.Item(4, 0).Value)
+        EnChile(Sub()
+                    a.AsignarToolStripMenuItem.PerformClick()
+                    Dim n = Forms.frmNuevaAsignacion
+                    Assert.Equal("LAVADO->CAMISAS->Camisa", n.lblTexto.Text)
+                    n.cboOperario.SelectedValue = 1
+                    n.numCantidad.Value = 2
+                    ConMensajes(Sub() n.btnGuardar.PerformClick(), DialogResult.Yes)
+                End Sub)
+        Assert.Equal("1|1|1|1|2|1500.5|1|Pendiente|1|1", Fila("select IDOperacion,IDProducto,IDCategoria,IDOperario,CantidadHace,ValorNew,Grupo,EstadoPagoOp,Modificable,IDUsuarioAsigna from trabajos_asignacion"))
+        Assert.Equal(4.0, a.dgvPorAsignar.Item(4, 0).Value)
         Assert.Equal("Ana", a.dgvAsignaciones.Item(5, 0).Value)
         a.dgvAsignaciones.CurrentCell = a.dgvAsignaciones.Rows(0).Cells(1)
         Assert.Contains("Eliminado correctamente", ConMensajes(Sub() a.EliminarToolStripMenuItem.PerformClick(), DialogResult.Yes))
         Assert.Equal("1|1", Fila("select Eliminado,IDUsuarioElimina from trabajos_asignacion"))
-        Assert.Equal(3.0, a.dgvPorAsignar.Item(4, 0).Value)
+        Assert.Equal(6.0, a.dgvPorAsignar.Item(4, 0).Value)
         Assert.Empty(Filas(a.dgvAsignaciones))
         a.Close()
         lista.Close()
@@ -215,8 +218,10 @@ Public Class ProductosTests
         Catalogo("Camisa")
         Operaria()
         Orden(4, {1, 3, 3000})
-        Assert.True(New clsOperarios().insertarOperario(New clsOperarios With {.nombre = "Luis"}))
+        Assert.True(New clsOperarios().insertarOperario(New clsOperarios With {.run = "12.345.678-9", .nombre = "Luis"}))
         Assert.True(New clsOperarios().insertaPorcentajeOperario(1, 2, 10))
+        Assert.Equal(2, New clsOperarios().listarOperarios("12.345.678-9", "lu").Rows(0)("IDOperario"))
+        Assert.Empty(New clsOperarios().listarOperarios("12.345.678-9", "ana").Rows)
         For Each op In {1, 2}
             Assert.True(New clsOperarios().insertaOperarioAsignacion(1, op, 1, 3 - op, Now.ToString("yyyy-MM-dd HH:mm:ss"), 1, 1000, 1))
         Next
@@ -243,6 +248,11 @@ Public Class ProductosTests
         Assert.StartsWith("ID" & vbTab & "NRO DOC" & vbTab & "FECHA" & vbTab & "OPERARIO", lineas(0))
         Assert.Contains(String.Join(vbTab, "Ana", "LAVADO", 1, "Camisa", "10 % ", 2000, 200, 50, "Mancha", 150, "Pendiente"), lineas(1))
         Directory.Delete(carpeta, True)
+        ' Another operator picked without searching again: nothing of Ana's is paid.
+        f.cboOperario.SelectedValue = 2
+        Assert.Equal({" Error, no hay registros por pagar"}, ConMensajes(Sub() f.btnPagar.PerformClick()))
+        f.cboOperario.SelectedValue = 1
+        f.btnBuscar.PerformClick()
         Assert.Contains(" Operación correcta", ConMensajes(Sub() f.btnPagar.PerformClick()))
         Assert.Equal("Pagado|0,Pendiente|1", Fila("select group_concat(EstadoPagoOp||'|'||Modificable) from trabajos_asignacion order by ID"))
         Assert.Equal("150", f.lblTotalPagado.Text)
@@ -262,11 +272,16 @@ Public Class ProductosTests
         Nueva()
         Catalogo()
         Assert.True(New clsOperarios().insertarOperario(New clsOperarios With {.nombre = "Ana"}))
+        Assert.True(New clsOperarios().insertaPorcentajeOperario(1, 1, 5))
         IDPERFIL = 2
         Dim vendedor As New frmPorcentajeBonos
         vendedor.Show()
         Assert.False(vendedor.btnNuevo.Enabled)
+        vendedor.rdTodos.Checked = True
+        vendedor.dgvPorcentajes.CurrentCell = vendedor.dgvPorcentajes.Rows(0).Cells(1)
+        Assert.False(vendedor.btnModificar.Enabled)
         vendedor.Close()
+        Assert.True(New clsOperarios().eliminarOperacionCategoriaBono(1))
         IDPERFIL = 1
         Dim f As New frmPorcentajeBonos
         f.Show()
@@ -275,6 +290,11 @@ Public Class ProductosTests
         f.cboOperario.SelectedValue = 1
         f.txtPorcentaje.Text = "15"
         Assert.Empty(ConMensajes(Sub() f.btnGuardar.PerformClick()))
+        f.btnNuevo.PerformClick()
+        f.cboCategoria.SelectedValue = 2
+        f.cboOperario.SelectedValue = 1
+        f.txtPorcentaje.Text = "30"
+        Assert.Equal({"No se pudo insertar, puede que ya exista operario con dicha familia"}, ConMensajes(Sub() f.btnGuardar.PerformClick()))
         f.rdTodos.Checked = True
         Assert.Equal({"PLANCHADO", "Ana", 15}, {f.dgvPorcentajes.Item(1, 0).Value, f.dgvPorcentajes.Item(2, 0).Value, f.dgvPorcentajes.Item(3, 0).Value})
         f.dgvPorcentajes.CurrentCell = f.dgvPorcentajes.Rows(0).Cells(1)

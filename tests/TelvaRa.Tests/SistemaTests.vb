@@ -54,9 +54,27 @@ Public Class SistemaTests
         ConMensajes(Sub() f.btnImportar.PerformClick())
         f.Close()
         Assert.Equal(1, Consulta("select * from clientes").Rows.Count)
+        File.Delete(Archivo) ' as a swap cut short between its two steps leaves it
         Dim aplicada As New clsGeneral
         Assert.Equal(0, Consulta("select * from clientes").Rows.Count)
         Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(Archivo), "bdpventlavanTmp.sdf")))
+    End Sub
+
+    ''' <summary>The paper height takes only numbers, from its first key on, and Enter on a lone "." moves on quietly.</summary>
+    <Fact>
+    Public Sub AltoDePapelSoloNumeros()
+        Dim f As New frmImpresora
+        f.Show()
+        Dim tecla = Function(c As Char)
+                        Dim e As New KeyPressEventArgs(c)
+                        GetType(TextBox).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtalto, {e})
+                        Return e.KeyChar
+                    End Function
+        f.txtalto.Text = ""
+        Assert.Equal(Chr(0), tecla("a"c))
+        f.txtalto.Text = "."
+        tecla(Chr(13))
+        f.Close()
     End Sub
 
     <Fact>
