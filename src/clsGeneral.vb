@@ -1,4 +1,4 @@
-﻿Imports TelvaRa.ModuleGeneral
+Imports TelvaRa.ModuleGeneral
 Imports System.Data.SqlServerCe
 Imports System.IO
 Imports System.Net

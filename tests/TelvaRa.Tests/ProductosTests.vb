@@ -240,6 +240,14 @@ Public Class ProductosTests
         ConMensajes(Sub() d.btnGuardar.PerformClick())
         Assert.Equal("150", f.lblTotalPendiente.Text)
         Assert.Equal("1|1|1|50|Mancha|1", Fila("select IDOperacion,IDCategoria,IDProducto,Descuento,Comentario,Grupo from operacion_prenda_bono_descuento"))
+        ' Changed under a comma-decimal culture, then back.
+        f.IngresarDescuentoToolStripMenuItem.PerformClick()
+        Forms.frmDescuentoBono.txtdescuento.Text = "49,5"
+        EnChile(Sub() ConMensajes(Sub() Forms.frmDescuentoBono.btnGuardar.PerformClick()))
+        Assert.Equal("49.5", Fila("select Descuento from operacion_prenda_bono_descuento"))
+        f.IngresarDescuentoToolStripMenuItem.PerformClick()
+        Forms.frmDescuentoBono.txtdescuento.Text = "50"
+        ConMensajes(Sub() Forms.frmDescuentoBono.btnGuardar.PerformClick())
         Dim carpeta = Path.Combine(Path.GetTempPath(), "telvara-bonos-" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(carpeta)
         Assert.Contains("Exportación guardada correctamente", ConMensajes(Sub() ConDialogos(carpeta, "bonos", Sub() f.btnExportar.PerformClick())))
