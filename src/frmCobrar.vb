@@ -208,8 +208,8 @@ Public Class frmCobrar
         Dim porcentaje As Double
         If txtdescuento.Text <> "0" And Double.TryParse(txtdescuento.Text, porcentaje) Then
             ' For example, 10000 with 15% gives 10000 - 1500 = 8500. The pending balance mirrors
-            ' the new total.
-            Me.lblTotalPagar.Text = dosDecimales((Convert.ToDouble(lbltotalsdcto.Text) - (Convert.ToDouble(lbltotalsdcto.Text) * (porcentaje / 100))))
+            ' the new total, shown with the culture's decimal separator as payment reads it.
+            Me.lblTotalPagar.Text = Double.Parse(dosDecimales((Convert.ToDouble(lbltotalsdcto.Text) - (Convert.ToDouble(lbltotalsdcto.Text) * (porcentaje / 100)))), Globalization.CultureInfo.InvariantCulture)
             Me.lblsaldo.Text = lblTotalPagar.Text
         Else
             Me.lblTotalPagar.Text = lbltotalsdcto.Text

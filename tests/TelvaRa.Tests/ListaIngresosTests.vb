@@ -71,10 +71,15 @@ Public Class ListaIngresosTests
         cobrar.CheckBox1.Checked = False
         Assert.Equal("Ana", cobrar.lblcliente.Text)
         cobrar.chknoimprime.Checked = True
-        Assert.Empty(ConMensajes(Sub() cobrar.btnEfectivo.PerformClick()))
+        ' Paid with 2.5 % off under a comma-decimal culture.
+        EnChile(Sub()
+                    cobrar.txtdescuento.Text = "2,5"
+                    Assert.Empty(ConMensajes(Sub() cobrar.btnEfectivo.PerformClick()))
+                End Sub)
         Assert.Equal(New Date(2024, 3, 15, 10, 30, 0), CDate(Consulta("select FechaPago from operacion_prenda where IDOperacion=" & id).Rows(0)(0)))
+        Assert.Equal(1462.5, CDbl(Consulta("select Total from operacion_prenda where IDOperacion=" & id).Rows(0)(0)))
         Dim pagos = New clsOrdenes().getPagosxId(id)
-        Assert.Equal(1500.0, CDbl(pagos.Rows.Cast(Of DataRow).Single()("Monto")))
+        Assert.Equal(1462.5, CDbl(pagos.Rows.Cast(Of DataRow).Single()("Monto")))
         Assert.Equal(1, CInt(pagos.Rows(0)("IDMedioPago")))
         Assert.Empty(New clsOrdenes().getPagosxId(otra).Rows)
         lista.Close()
