@@ -107,6 +107,15 @@ Public Class IngresosTests
         Assert.Contains(New frmPrincipal().paginasImpresion(1, "PAGO", 0, "", "", False)(0), Function(l) l.Texto = "TOTAL" AndAlso l.Importe = "$ 3,087.5")
     End Sub
 
+    ''' <summary>Camisa picked on the order screen and entered for Ana, which opens the payment tab.</summary>
+    Private Shared Sub CamisaParaAna(ByVal f As Ingresos)
+        CType(f.TabControlFamilia.SelectedTab.Controls.Find("1", True).Single(), Button).PerformClick()
+        CType(f.pnlProd.Controls.Find("1", True).Single(), Button).PerformClick()
+        f.txtNombre.Text = "Ana"
+        f.txtTelefono.Text = "912345678"
+        Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+    End Sub
+
     ''' <summary>A product taken out of the catalogue while on the screen: no order is kept and none is reported as entered.</summary>
     <Fact>
     Public Sub OrdenConProductoBorradoNoSeGuarda()
@@ -118,11 +127,7 @@ Public Class IngresosTests
         Productos(2)
         Dim f As New Ingresos
         f.Show()
-        CType(f.TabControlFamilia.SelectedTab.Controls.Find("1", True).Single(), Button).PerformClick()
-        CType(f.pnlProd.Controls.Find("1", True).Single(), Button).PerformClick()
-        f.txtNombre.Text = "Ana"
-        f.txtTelefono.Text = "912345678"
-        Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+        CamisaParaAna(f)
         Consulta("delete from productos where IDProducto=1")
         f.btnEfectivo.PerformClick()
         Assert.Equal({"Vuelva a intentarlo mas tarde,no se ha podido insertar"}, ConMensajes(Sub() f.btnIngresarOrden.PerformClick()))
@@ -144,11 +149,7 @@ Public Class IngresosTests
                     caja.btnAbrirCaja.PerformClick()
                     Dim f As New Ingresos
                     f.Show()
-                    CType(f.TabControlFamilia.SelectedTab.Controls.Find("1", True).Single(), Button).PerformClick()
-                    CType(f.pnlProd.Controls.Find("1", True).Single(), Button).PerformClick()
-                    f.txtNombre.Text = "Ana"
-                    f.txtTelefono.Text = "912345678"
-                    Assert.Empty(ConMensajes(Sub() f.btnIngresar.PerformClick()))
+                    CamisaParaAna(f)
                     f.btnEfectivo.PerformClick()
                     f.CheckBox1.Checked = True
                     f.txtTotalAbono.Text = "1000,5"
