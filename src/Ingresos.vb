@@ -84,13 +84,7 @@ Partial Public Class Ingresos
     Private nombrecategoria As String
     Public concepto As String
     Public cantImp As Integer
-    ''' <summary>
-    ''' The thread object is created once per form but is not started here. A Thread can be started
-    ''' only once, and a second Start on this same object throws ThreadStateException, so a repeat
-    ''' run needs a new Thread. To match ParameterizedThreadStart, h must take a single Object
-    ''' argument.
-    ''' </summary>
-    Private thread As New System.Threading.Thread(New System.Threading.ParameterizedThreadStart(AddressOf h))
+    Private thread As System.Threading.Thread
     Private emailcliente As String
     Private mifocus As String
     ''' <summary>
@@ -106,9 +100,6 @@ Partial Public Class Ingresos
     ''' </summary>
     Public Sub New()
         InitializeComponent()
-    End Sub
-
-    Private Sub h(ByVal o As Object)
     End Sub
 
 End Class

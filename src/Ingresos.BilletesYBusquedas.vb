@@ -1,5 +1,4 @@
 Imports System.Data
-Imports TelvaRa.String_Functions
 Imports TelvaRa.FormFunctions
 
 Partial Public Class Ingresos
