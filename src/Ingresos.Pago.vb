@@ -209,16 +209,13 @@ Partial Public Class Ingresos
     Shared Function DecodeBase64ToString(ByVal valor As String) As String
         Dim toByte() As Byte
         toByte = Convert.FromBase64String(valor)
-        Dim toASCII As String = System.Text.Encoding.UTF8.GetString(toByte)
-        Return toASCII
+        Return System.Text.Encoding.UTF8.GetString(toByte)
     End Function
 
     Shared Function EncodeStrToBase64(ByVal valor As String) As String
-        Dim Unicode() As Byte
-        Unicode = System.Text.Encoding.UTF8.GetBytes(valor)
-        Dim encodestr As String
-        encodestr = Convert.ToBase64String(Unicode)
-        Return encodestr
+        Dim bytes() As Byte
+        bytes = System.Text.Encoding.UTF8.GetBytes(valor)
+        Return Convert.ToBase64String(bytes)
     End Function
 
     ''' <summary>
@@ -235,7 +232,7 @@ Partial Public Class Ingresos
     End Sub
 
     Private Sub txtPagaCon_KeyDown1(sender As Object, e As KeyEventArgs) Handles txtPagaCon.KeyDown
-        If e.KeyValue = 13 Then ' 13 es el número que le corresponde al Enter
+        If e.KeyCode = Keys.Enter Then
             btnEfectivo.Focus()
         End If
     End Sub

@@ -116,13 +116,11 @@ Public Class clsProductos
     Public Function existeProductoServicio(nombre As String, subcategoria As String) As Integer
         Dim tablaProducto As New DataTable 'Tabla
         tablaProducto = getProductoServicio(nombre, subcategoria)
-        Dim existe As Integer
         If tablaProducto.Rows.Count > 0 Then
-            existe = tablaProducto.Rows(0).Item(0)
+            Return tablaProducto.Rows(0).Item(0)
         Else
             Return 0
         End If
-        Return existe
     End Function
     ''' <summary>
     ''' Both values go as parameters. Nothing for either is sent as an empty string.
@@ -239,12 +237,11 @@ Public Class clsProductos
     End Function
     Public Function insertarProducto(ByVal nombre As String, ByVal idsubcategoria As Integer, ByVal valor As Double, ByVal unidad As String) As Boolean
         ' @valor receives the two-decimal text from dosDecimales, not the Double itself.
-        Dim number1 As String = dosDecimales(valor)
         ' New products always start with Estado=1.
         _query = "insert into productos(Nombre,IDSubCategoria,Valor,Estado,Unidad) values(@nombre," & idsubcategoria & ",@valor,1,@unidad)"
         Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         cmd.Parameters.AddWithValue("@nombre", If(nombre, ""))
-        cmd.Parameters.AddWithValue("@valor", number1)
+        cmd.Parameters.AddWithValue("@valor", dosDecimales(valor))
         cmd.Parameters.AddWithValue("@unidad", If(unidad, ""))
         Try
             ' The connection is opened only when closed and is not closed here. It stays open for
@@ -401,12 +398,11 @@ Public Class clsProductos
     End Function
     Public Function actualizaProducto(ByVal id As String, ByVal nombre As String, ByVal IDSubCategoria As Integer, ByVal VALOR As Double, ByVal unidad As String) As Boolean
         ' @valor receives the two-decimal text from dosDecimales, not the Double itself.
-        Dim number1 As String = dosDecimales(VALOR)
         ' Saving a product also sets Estado=1, so an edit reactivates an inactive product.
         _query = "update productos set Nombre=@nombre,IDSubCategoria=" & IDSubCategoria & ",Valor=@valor,Unidad=@unidad, Estado=1 where IDProducto=@id"
         Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         cmd.Parameters.AddWithValue("@nombre", If(nombre, ""))
-        cmd.Parameters.AddWithValue("@valor", number1)
+        cmd.Parameters.AddWithValue("@valor", dosDecimales(VALOR))
         cmd.Parameters.AddWithValue("@unidad", If(unidad, ""))
         cmd.Parameters.AddWithValue("@id", If(id, ""))
         Try
@@ -445,8 +441,7 @@ Public Class clsProductos
     ''' </summary>
     Public Function dosDecimales(ByVal numero As Double) As String
         Dim doubleNumber As Double = CDbl(FormatNumber(numero, 2))
-        Dim number1 As String = doubleNumber.ToString.Replace(",", ".")
-        Return number1
+        Return doubleNumber.ToString.Replace(",", ".")
     End Function
 #End Region
     ''' <summary>

@@ -4,7 +4,7 @@ Public Class frmAsignacionTrabajo
     Dim objOrden As clsOrdenes = New clsOrdenes
     Dim objGeneral As clsGeneral = New clsGeneral
 
-    Private Sub frmOperacionCategoria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAsignacionTrabajo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The context menus are attached here, not in the designer.
         dgvPorAsignar.ContextMenuStrip = ContextMenuStrip1
         dgvAsignaciones.ContextMenuStrip = ContextMenuStrip2
@@ -21,16 +21,16 @@ Public Class frmAsignacionTrabajo
     End Sub
     Sub buscaCodigo()
         If txtbuscar.Text <> "" Then
-            Dim Cadena1 As String = txtbuscar.Text.ToString
+            Dim Cadena1 As String = txtbuscar.Text
             ' Split("N") turns the string into the single char 'N'. "N25" or "OT N25" gives two
             ' parts and the part after the N is used; "25" gives one part. Two or more Ns leave
             ' more than two parts, so part 0 is used.
-            Dim probando() As String = Cadena1.Split("N")
+            Dim partes() As String = Cadena1.Split("N")
             Try
-                If probando.Length = 2 Then
-                    grilla(CInt(probando(1)))
+                If partes.Length = 2 Then
+                    grilla(CInt(partes(1)))
                 Else
-                    grilla(CInt(probando(0)))
+                    grilla(CInt(partes(0)))
                 End If
             Catch ex As Exception
                 MessageBox.Show("Revise que orden sea entera", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -43,15 +43,15 @@ Public Class frmAsignacionTrabajo
         End If
     End Sub
    
-    Private Sub dgvOperacionCategoria_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPorAsignar.CellContentClick
+    Private Sub dgvPorAsignar_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPorAsignar.CellContentClick
 
     End Sub
 
-    Private Sub dgvOperacionCategoria_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvPorAsignar.RowPostPaint
+    Private Sub dgvPorAsignar_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvPorAsignar.RowPostPaint
 
     End Sub
 
-    Private Sub dgvOperacionCategoria_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvPorAsignar.SelectionChanged
+    Private Sub dgvPorAsignar_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvPorAsignar.SelectionChanged
 
     End Sub
 
@@ -71,13 +71,13 @@ Public Class frmAsignacionTrabajo
             Exit Sub
         End If
         ' Column positions follow the table returned by trabajoPorAsignar: 0 order id, 4 quantity,
-        ' 5 product, 7 category, 8 lot value, 9 group. Reordering those columns breaks these
+        ' 5 product, 7 category, 8 unit value, 9 group. Reordering those columns breaks these
         ' reads.
         Dim idorden As Integer = CInt(dgvPorAsignar.Item(0, dgvPorAsignar.CurrentRow.Index).Value)
         Dim cantidad As Integer = CInt(dgvPorAsignar.Item(4, dgvPorAsignar.CurrentRow.Index).Value)
-        Dim iddescripcion As Integer = CInt(dgvPorAsignar.Item(5, dgvPorAsignar.CurrentRow.Index).Value)
+        Dim idproducto As Integer = CInt(dgvPorAsignar.Item(5, dgvPorAsignar.CurrentRow.Index).Value)
         Dim idcategoria As Integer = CInt(dgvPorAsignar.Item(7, dgvPorAsignar.CurrentRow.Index).Value)
-        Dim valorLote As Double = CDbl(dgvPorAsignar.Item(8, dgvPorAsignar.CurrentRow.Index).Value)
+        Dim valorUnitario As Double = CDbl(dgvPorAsignar.Item(8, dgvPorAsignar.CurrentRow.Index).Value)
         Dim grupo As Integer = CInt(dgvPorAsignar.Item(9, dgvPorAsignar.CurrentRow.Index).Value)
         Dim texto As String
         texto = dgvPorAsignar.Item(3, dgvPorAsignar.CurrentRow.Index).Value & "->" & dgvPorAsignar.Item(2, dgvPorAsignar.CurrentRow.Index).Value & "->" & dgvPorAsignar.Item(1, dgvPorAsignar.CurrentRow.Index).Value
@@ -86,11 +86,11 @@ Public Class frmAsignacionTrabajo
         frmNuevaAsignacion.Show()
         frmNuevaAsignacion.lblTexto.Text = texto
         frmNuevaAsignacion.lblOrden.Text = idorden
-        frmNuevaAsignacion.lblProductoId.Text = iddescripcion
+        frmNuevaAsignacion.lblProductoId.Text = idproducto
         frmNuevaAsignacion.lblIdCategoria.Text = idcategoria
         ' Caps the quantity to assign at the row's quantity.
         frmNuevaAsignacion.numCantidad.Maximum = cantidad
-        frmNuevaAsignacion.lblnewValuexUni.Text = valorLote
+        frmNuevaAsignacion.lblnewValuexUni.Text = valorUnitario
         frmNuevaAsignacion.lblGrupo.Text = grupo
         frmNuevaAsignacion.cboOperario1()
         frmNuevaAsignacion.Focus()
@@ -103,9 +103,9 @@ Public Class frmAsignacionTrabajo
         End If
         Dim idasignacion As Integer = CInt(dgvAsignaciones.Item(0, dgvAsignaciones.CurrentRow.Index).Value)
         ' Column 10 is read positionally from the trabajoAsignado table.
-        Dim pago As Integer = CInt(dgvAsignaciones.Item(10, dgvAsignaciones.CurrentRow.Index).Value)
+        Dim modificable As Integer = CInt(dgvAsignaciones.Item(10, dgvAsignaciones.CurrentRow.Index).Value)
         ' A value of 0 in column 10 blocks deletion.
-        If pago = 0 Then
+        If modificable = 0 Then
             MessageBox.Show("No se puede eliminar registro ya pagado", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

@@ -19,44 +19,36 @@ Public Class frmCaja
             btnCerrarCaja.Enabled = True
             btnAbrirCaja.Enabled = False
         End If
-        If IDPERFIL = 2 Then
-
-        End If
         actualizaGrilla()
         Ingresos.Close()
     End Sub
     Sub actualizaGrilla()
         Dim dtblAux As DataTable
-        Dim totalVentasEfectivo As Double
-        Dim comp As Double
-        Dim mont As Double
+        Dim totalVentas As Double
+        Dim totalRetiros As Double
+        Dim totalIngresos As Double
 
 
-        If IDPERFIL = 2 Then
-
-        End If
 
         dtblAux = objGeneral.listaCajaAbierta
         dgvCaja.DataSource = dtblAux
         dgvCaja.Refresh()
-        totalVentasEfectivo = 0
-        comp = 0
-        mont = 0
+        totalVentas = 0
+        totalRetiros = 0
+        totalIngresos = 0
 
         For Each rowAux As DataRow In dtblAux.Rows
             ' The five payment types count as sales, INGRESO and PAGO FIADO add cash, RETIRO
             ' subtracts and any other item is ignored. Example: Efectivo 1000, INGRESO 200, PAGO
             ' FIADO 50 and RETIRO 300 give a total of 950 and sales of 1000.
             If rowAux("Item") = "Efectivo" Or rowAux("Item") = "Tarjeta Débito" Or rowAux("Item") = "Tarjeta Crédito" Or rowAux("Item") = "Cheque" Or rowAux("Item") = "Transferencia" Then
-                Dim montoAux As Double
-                montoAux = rowAux("Total")
-                totalVentasEfectivo = totalVentasEfectivo + montoAux
+                totalVentas = totalVentas + rowAux("Total")
             ElseIf rowAux("Item") = "INGRESO" Then
-                mont = mont + rowAux("Total")
+                totalIngresos = totalIngresos + rowAux("Total")
             ElseIf rowAux("Item") = "PAGO FIADO" Then
-                mont = mont + rowAux("Total")
+                totalIngresos = totalIngresos + rowAux("Total")
             ElseIf rowAux("Item") = "RETIRO" Then
-                comp = comp + rowAux("Total")
+                totalRetiros = totalRetiros + rowAux("Total")
 
             End If
         Next
@@ -65,10 +57,10 @@ Public Class frmCaja
         dgvCaja.Columns.Item(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgvCaja.Columns.Item(2).Width = 200
         dgvCaja.Columns.Item(3).Width = 200
-        lblTotal.Text = (totalVentasEfectivo + mont) - comp
+        lblTotal.Text = (totalVentas + totalIngresos) - totalRetiros
         ' This label is hidden; its text is passed on as the sales figure when the register is
         ' closed.
-        lblVentas.Text = totalVentasEfectivo
+        lblVentas.Text = totalVentas
 
     End Sub
 
@@ -84,8 +76,8 @@ Public Class frmCaja
 
         ' A non-numeric amount is ignored without any message.
         If IsNumeric(txtDinero.Text) Then
-            ' 7 is the No answer, which cancels the deposit.
-            If MessageBox.Show("Esta seguro que deseas ingresar " & SIMBOLOM & " " & txtDinero.Text & " ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = 7 Then Exit Sub
+            ' No cancels the deposit.
+            If MessageBox.Show("Esta seguro que deseas ingresar " & SIMBOLOM & " " & txtDinero.Text & " ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then Exit Sub
             If (objGeneral.ingresaDineroCaja(CDbl(txtDinero.Text), txtComentario.Text)) Then
                 MessageBox.Show("Ingreso correcto", "Sistema")
                 actualizaGrilla()
@@ -105,7 +97,7 @@ Public Class frmCaja
         End If
 
         If IsNumeric(txtDinero.Text) Then
-            If MessageBox.Show("Esta seguro que deseas retirar " & txtDinero.Text & "  pesos ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = 7 Then Exit Sub
+            If MessageBox.Show("Esta seguro que deseas retirar " & txtDinero.Text & "  pesos ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then Exit Sub
             If (objGeneral.retiraDineroCaja(CDbl(txtDinero.Text), txtComentario.Text)) Then
                 MessageBox.Show("Salida correcta", "Sistema")
                 actualizaGrilla()
@@ -124,7 +116,7 @@ Public Class frmCaja
             Exit Sub
 
         End If
-        If MessageBox.Show("Esta seguro que deseas cerrar caja  ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = 7 Then Exit Sub
+        If MessageBox.Show("Esta seguro que deseas cerrar caja  ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then Exit Sub
         ' The label texts are sent as the closing total and sales, and "getdate()" is passed as a
         ' literal string.
         If (objGeneral.cierraCaja(lblTotal.Text, lblVentas.Text, txtComentario.Text, "getdate()", "")) Then

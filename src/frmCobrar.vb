@@ -45,7 +45,7 @@ Public Class frmCobrar
     End Sub
 
     Private Sub txtPagaCon_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If (e.KeyValue = 35) Then
+        If (e.KeyCode = Keys.End) Then
             btnEfectivo.PerformClick()
             e.Handled = True
         End If
@@ -166,7 +166,7 @@ Public Class frmCobrar
     ''' Enter moves focus to the cash button, so a second Enter pays in cash.
     ''' </summary>
     Private Sub txtPagaCon_KeyDown1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPagaCon.KeyDown
-        If (e.KeyValue = 13) Then
+        If (e.KeyCode = Keys.Enter) Then
             btnEfectivo.Focus()
         End If
     End Sub

@@ -20,9 +20,9 @@ Public Class frmContabilizaTrabajo
     ''' row, so unordered rows would split one group into several nodes.
     ''' </summary>
     Sub llenaTreeview()
-        Dim i, iii, iCantiCate, iCantiSubCate As Integer
-        Dim iiii As Integer = -1
-        Dim iiiSub As Integer = -1
+        Dim i, indiceCat, iCantiCate, iCantiSubCate As Integer
+        Dim indiceSubCat As Integer = -1
+        Dim indiceProd As Integer = -1
         Dim dtDatos As New DataTable
         TreeView1.Nodes.Clear()
         ' Whole days are counted: the start is cut to 00:00:00 and the end pushed to 23:59:59,
@@ -33,63 +33,63 @@ Public Class frmContabilizaTrabajo
         iCantiCate = 0
         iCantiSubCate = 0
         Dim iDato As New TreeNode
-        Dim idsubcatac, _CatArray, _sbCatArray, idCata As Integer
+        Dim idsubcatac, idCatAnterior, idSubCatAnterior, idCata As Integer
         If dtDatos.Rows.Count > 0 Then
             For i = 0 To dtDatos.Rows.Count - 1
                 idCata = dtDatos.Rows(i).Item("IDCategoria")
                 idsubcatac = dtDatos.Rows(i).Item("IDSubCategoria")
-                ' iii indexes the current category node and iiii its current subcategory node; -1
+                ' indiceCat indexes the current category node and indiceSubCat its current subcategory node; -1
                 ' marks that no row has been read yet.
-                If iiii = -1 Then
+                If indiceSubCat = -1 Then
                     Me.TreeView1.Nodes.Add(newNode(dtDatos.Rows(i).Item("Categoria"), "C_" & dtDatos.Rows(i).Item("IDCategoria")))
-                    _CatArray = idCata
+                    idCatAnterior = idCata
                 End If
-                If iiiSub = -1 Then
-                    iiii = 0
-                    Me.TreeView1.Nodes(iii).Nodes.Add(newNode(dtDatos.Rows(i).Item("SubCategoria"), "S_" & dtDatos.Rows(i).Item("IDSubCategoria")))
-                    _sbCatArray = idsubcatac
+                If indiceProd = -1 Then
+                    indiceSubCat = 0
+                    Me.TreeView1.Nodes(indiceCat).Nodes.Add(newNode(dtDatos.Rows(i).Item("SubCategoria"), "S_" & dtDatos.Rows(i).Item("IDSubCategoria")))
+                    idSubCatAnterior = idsubcatac
                 End If
                 ' Totals go into the node text only when a group closes, as "(n)" after its name.
-                If idCata <> _CatArray Then
+                If idCata <> idCatAnterior Then
                     'cada vez que cambia de categoria
-                    TreeView1.Nodes(iii).Text = TreeView1.Nodes(iii).Text & "(" & iCantiCate & ")"
-                    TreeView1.Nodes(iii).Nodes(iiii).Text = TreeView1.Nodes(iii).Nodes(iiii).Text & "(" & iCantiSubCate & ")"
-                    iiii = 0
-                    iiiSub = 0
+                    TreeView1.Nodes(indiceCat).Text = TreeView1.Nodes(indiceCat).Text & "(" & iCantiCate & ")"
+                    TreeView1.Nodes(indiceCat).Nodes(indiceSubCat).Text = TreeView1.Nodes(indiceCat).Nodes(indiceSubCat).Text & "(" & iCantiSubCate & ")"
+                    indiceSubCat = 0
+                    indiceProd = 0
                     iCantiCate = 0
                     iCantiSubCate = 0
-                    iii = iii + 1
+                    indiceCat = indiceCat + 1
                     Me.TreeView1.Nodes.Add(newNode(dtDatos.Rows(i).Item("Categoria"), "C_" & dtDatos.Rows(i).Item("IDCategoria")))
-                    If idsubcatac <> _sbCatArray Then
-                        iiiSub = 0
-                        Me.TreeView1.Nodes(iii).Nodes.Add(newNode(dtDatos.Rows(i).Item("SubCategoria"), "S_" & dtDatos.Rows(i).Item("IDSubCategoria")))
-                        _sbCatArray = idsubcatac
+                    If idsubcatac <> idSubCatAnterior Then
+                        indiceProd = 0
+                        Me.TreeView1.Nodes(indiceCat).Nodes.Add(newNode(dtDatos.Rows(i).Item("SubCategoria"), "S_" & dtDatos.Rows(i).Item("IDSubCategoria")))
+                        idSubCatAnterior = idsubcatac
                     Else
-                        iiiSub = iiiSub + 1
+                        indiceProd = indiceProd + 1
                     End If
-                    _CatArray = idCata
-                ElseIf idsubcatac <> _sbCatArray Then
+                    idCatAnterior = idCata
+                ElseIf idsubcatac <> idSubCatAnterior Then
                     'cada vez que cambia de subcategoria
-                    TreeView1.Nodes(iii).Nodes(iiii).Text = TreeView1.Nodes(iii).Nodes(iiii).Text & "(" & iCantiSubCate & ")"
-                    iiiSub = 0
-                    iiii = iiii + 1
+                    TreeView1.Nodes(indiceCat).Nodes(indiceSubCat).Text = TreeView1.Nodes(indiceCat).Nodes(indiceSubCat).Text & "(" & iCantiSubCate & ")"
+                    indiceProd = 0
+                    indiceSubCat = indiceSubCat + 1
                     iCantiSubCate = 0
-                    Me.TreeView1.Nodes(iii).Nodes.Add(newNode(dtDatos.Rows(i).Item("SubCategoria"), "S_" & dtDatos.Rows(i).Item("IDSubCategoria")))
-                    _sbCatArray = idsubcatac
+                    Me.TreeView1.Nodes(indiceCat).Nodes.Add(newNode(dtDatos.Rows(i).Item("SubCategoria"), "S_" & dtDatos.Rows(i).Item("IDSubCategoria")))
+                    idSubCatAnterior = idsubcatac
                 Else
-                    iiiSub = iiiSub + 1
+                    indiceProd = indiceProd + 1
                 End If
                 'aqui sumo las cantidades de productos en subcategoria y categoria
                 iCantiCate += dtDatos.Rows(i).Item("Cantidad")
                 iCantiSubCate += dtDatos.Rows(i).Item("Cantidad")
                 ' Example: two rows of 3 and 4 in one subcategory give product nodes "(3)" and
                 ' "(4)", and later "(7)" on both the subcategory and the category.
-                Me.TreeView1.Nodes(iii).Nodes(iiii).Nodes.Add(newNode(dtDatos.Rows(i).Item("Producto") & "(" & dtDatos.Rows(i).Item("Cantidad") & ")", "P_" & dtDatos.Rows(i).Item("IDProducto")))
+                Me.TreeView1.Nodes(indiceCat).Nodes(indiceSubCat).Nodes.Add(newNode(dtDatos.Rows(i).Item("Producto") & "(" & dtDatos.Rows(i).Item("Cantidad") & ")", "P_" & dtDatos.Rows(i).Item("IDProducto")))
             Next
             ' The last category and subcategory never see an id change, so their totals are added
             ' after the loop.
-            TreeView1.Nodes(iii).Text = TreeView1.Nodes(iii).Text & "(" & iCantiCate & ")"
-            TreeView1.Nodes(iii).Nodes(iiii).Text = TreeView1.Nodes(iii).Nodes(iiii).Text & "(" & iCantiSubCate & ")"
+            TreeView1.Nodes(indiceCat).Text = TreeView1.Nodes(indiceCat).Text & "(" & iCantiCate & ")"
+            TreeView1.Nodes(indiceCat).Nodes(indiceSubCat).Text = TreeView1.Nodes(indiceCat).Nodes(indiceSubCat).Text & "(" & iCantiSubCate & ")"
         End If
     End Sub
     Function newNode(ByVal texto As String, name As String) As TreeNode
@@ -121,8 +121,6 @@ Public Class frmContabilizaTrabajo
     End Sub
 
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        If e.Node.Text IsNot Nothing And e.Node.Parent IsNot Nothing Then
-        End If
     End Sub
 
     

@@ -1075,16 +1075,12 @@ Public Class frmListaIngresos
     Public Shared Function DecodeBase64ToString(ByVal valor As String) As String
         Dim dataDecode As Byte()
         dataDecode = Convert.FromBase64String(valor)
-        Dim strData As String
-        strData = System.Text.Encoding.UTF8.GetString(dataDecode)
-        Return strData
+        Return System.Text.Encoding.UTF8.GetString(dataDecode)
     End Function
     Public Shared Function EncodeStrToBase64(ByVal valor As String) As String
         Dim data As Byte()
         data = System.Text.Encoding.UTF8.GetBytes(valor)
-        Dim strBase As String
-        strBase = Convert.ToBase64String(data)
-        Return strBase
+        Return Convert.ToBase64String(data)
     End Function
 
     Private Sub dgvDetalleIngresos_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDetalleIngresos.CellContentClick

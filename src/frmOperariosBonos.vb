@@ -262,9 +262,8 @@ Public Class frmOperariosBonos
         Next
         ' Nothing is paid unless the pending total is above zero.
         If TotalP > 0 Then
-            Dim result As Integer = MessageBox.Show("Se ha encontrado $ " & TotalP & " por pagar, ¿está seguro que desea pagarlo? .Esta operación no tiene opción de volver atrás", "Sistema", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
-            ' A result of 1 is DialogResult.OK.
-            If result = 1 Then
+            Dim result As DialogResult = MessageBox.Show("Se ha encontrado $ " & TotalP & " por pagar, ¿está seguro que desea pagarlo? .Esta operación no tiene opción de volver atrás", "Sistema", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
+            If result = Windows.Forms.DialogResult.OK Then
                 objOperarios.modificaOperarioCategoriaPagado(ids)
                 MessageBox.Show(" Operación correcta", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 frmAsignacionTrabajo.Close()

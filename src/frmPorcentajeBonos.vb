@@ -115,7 +115,7 @@ Public Class frmPorcentajeBonos
         ' Setting KeyChar to Chr(0) discards the key. Minus, plus, point, comma and slash are
         ' rejected so no sign or decimal part can be typed, and MaxLength 3 caps the field at three
         ' characters.
-        If ((e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8)) Or CType(e.KeyChar, String) = Chr(45) Or CType(e.KeyChar, String) = "+" Or CType(e.KeyChar, String) = "." Or CType(e.KeyChar, String) = "," Or CType(e.KeyChar, String) = "/" Then
+        If ((e.KeyChar < Chr(44) Or e.KeyChar > Chr(57)) And e.KeyChar <> Chr(8)) Or e.KeyChar = "-" Or e.KeyChar = "+" Or e.KeyChar = "." Or e.KeyChar = "," Or e.KeyChar = "/" Then
             e.KeyChar = ChrW(0)
         End If
     End Sub

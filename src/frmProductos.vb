@@ -230,11 +230,9 @@ Public Class frmProductos
     End Sub
 
     Private Function quitarSaltosLinea(ByVal texto As String, ByVal caracterReemplazar As String) As String
-        Dim Texto2 As String
         ' LF and CR are replaced separately, so a CRLF pair becomes two replacement strings: "a"
         ' CRLF "b" with " " gives "a  b".
-        Texto2 = Replace(Replace(texto, Chr(10), caracterReemplazar), Chr(13), caracterReemplazar)
-        Return Texto2
+        Return Replace(Replace(texto, Chr(10), caracterReemplazar), Chr(13), caracterReemplazar)
     End Function
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click

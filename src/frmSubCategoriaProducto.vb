@@ -35,7 +35,7 @@ Public Class frmSubCategoriaProducto
     End Sub
     Public Sub llenaTreeview()
         Dim dt As New DataTable
-        Dim i, j, cont, c As Integer
+        Dim i, j, idCategoria, c As Integer
 
         TreeView1.Nodes.Clear()
 
@@ -47,32 +47,32 @@ Public Class frmSubCategoriaProducto
         j = 0
 
         Dim nodo As New TreeNode
-        Dim aux As Integer
-        cont = 0
+        Dim idCategoriaAnterior As Integer
+        idCategoria = 0
         If dt.Rows.Count > 0 Then
             ' Rows must come sorted by IDCategoria: a new family node starts only when the ID
             ' changes from the previous row, so a family that shows up again later gets a second
             ' root node. An empty table leaves the tree empty.
             For i = 0 To dt.Rows.Count - 1
-                cont = dt.Rows(i)("IDCategoria")
+                idCategoria = dt.Rows(i)("IDCategoria")
                 ' First row only: it opens family node 0. The Else branch below then adds its
                 ' first subcategory, because c is still -1 and becomes 0.
                 If c = -1 Then
                     TreeView1.Nodes.Add(New TreeNode(dt.Rows(i)("Categoria")))
                     TreeView1.Nodes(j).Name = dt.Rows(i)("IDCategoria")
-                    aux = cont
+                    idCategoriaAnterior = idCategoria
                 End If
                 ' Family changed, so open a new root node and reset the child index. Family nodes
                 ' keep IDCategoria in Name and subcategory nodes keep IDSubCategoria, which
                 ' AfterSelect reads back.
-                If ((cont <> aux) And (c <> -1)) Then
+                If ((idCategoria <> idCategoriaAnterior) And (c <> -1)) Then
                     c = 0
                     j = j + 1
                     TreeView1.Nodes.Add(New TreeNode(dt.Rows(i)("Categoria")))
                     TreeView1.Nodes(j).Name = dt.Rows(i)("IDCategoria")
                     TreeView1.Nodes(j).Nodes.Add(New TreeNode(dt.Rows(i)("Descripcion")))
                     TreeView1.Nodes(j).Nodes(c).Name = dt.Rows(i)("IDSubCategoria")
-                    aux = cont
+                    idCategoriaAnterior = idCategoria
                 Else
                     c = c + 1
                     TreeView1.Nodes(j).Nodes.Add(New TreeNode(dt.Rows(i)("Descripcion")))
@@ -111,7 +111,6 @@ Public Class frmSubCategoriaProducto
             lblElimina.Text = e.Node.Text
             cboCategoria.SelectedValue = CInt(e.Node.Parent.Name)
         End If
-        Exit Sub
     End Sub
 
     Private Sub btnGuardarModifica_Click(sender As System.Object, e As System.EventArgs) Handles btnGuardarModifica.Click
@@ -212,16 +211,13 @@ Public Class frmSubCategoriaProducto
     ''' </summary>
     Public Shared Function DecodeBase64ToString(ByVal valor As String) As String
         Dim data As Byte() = Convert.FromBase64String(valor)
-        Dim texto As String = System.Text.UTF8Encoding.UTF8.GetString(data)
-        Return texto
+        Return System.Text.Encoding.UTF8.GetString(data)
     End Function
     ''' <summary>
     ''' Round-trips with DecodeBase64ToString, e.g. "AB" gives "QUI=".
     ''' </summary>
     Public Shared Function EncodeStrToBase64(ByVal valor As String) As String
-        Dim texto As String
-        Dim data As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes(valor)
-        texto = Convert.ToBase64String(data)
-        Return texto
+        Dim data As Byte() = System.Text.Encoding.UTF8.GetBytes(valor)
+        Return Convert.ToBase64String(data)
     End Function
 End Class
