@@ -38,17 +38,17 @@ Partial Public Class Ingresos
 
     End Sub
     Private Sub btnBuscarTelefono_Click(sender As Object, e As EventArgs) Handles btnBuscarTelefono.Click
-        Dim estado As Form
+        Dim NameofForm As Form
         Try
             ' A lookup failure is treated the same as the form not being open.
-            estado = GetFormByName(Me.Name & "Cli")
+            NameofForm = GetFormByName(Me.Name & "Cli")
         Catch ex As Exception
-            estado = Nothing
+            NameofForm = Nothing
 
         End Try
 
 
-        If IsDBNull(estado) Or IsNothing(estado) Then
+        If IsDBNull(NameofForm) Or IsNothing(NameofForm) Then
             dim frmcliente as new frmSeleccionaCliente
             ' This name must match the one searched above, so later clicks reuse this window
             ' instead of opening another.
@@ -57,8 +57,8 @@ Partial Public Class Ingresos
             frmcliente.Show()
             frmcliente.Focus()
         Else
-            estado.Show()
-            estado.Focus()
+            NameofForm.Show()
+            NameofForm.Focus()
 
         End If
 

@@ -9,16 +9,13 @@ Partial Public Class Ingresos
         Dim idgrupoProducto As Integer
 
         Dim idproducto As String = dt.Rows(0).Item("IDProducto")
-        Dim pUnidad As Double
         Dim nombreproducto As String
         Dim flag As Boolean
 
         Dim pValor As Double = dt.Rows(0).Item("Valor")
         nombreproducto = dt.Rows(0).Item("Nombre")
-        Dim pOferta As Double
         Dim Precio As Double
         Dim TotalSinDescuento As Double
-        Dim TotalOrden As Double
         Dim desc As String
         Dim unidadProducto As String = dt.Rows(0).Item("Unidad")
         desc = ""
@@ -29,8 +26,6 @@ Partial Public Class Ingresos
 
 
             For i = 0 To dgvOrdenes.Rows.Count - 1
-                pOferta = 0
-
                 ' Column 7 holds the group for product rows and "0" for category header rows;
                 ' after the loop this holds the last row's group, which decides below whether a
                 ' new header is needed.
@@ -90,10 +85,10 @@ Partial Public Class Ingresos
         If flag = False Then
             Precio = Double.Parse(pValor * cantidad)
 
-            Dim cell As New Button
+            Dim btnNota As New Button
 
-            cell.Text = "Nota"
-            cell.Name = "cComentario"
+            btnNota.Text = "Nota"
+            btnNota.Name = "cComentario"
 
             ' A new header row is added only when the last header's category or the last row's
             ' group differs from the current one. Consecutive items of one category therefore
@@ -102,10 +97,10 @@ Partial Public Class Ingresos
 
                 ' The header uses ID 0 and column 7 "0", which is what the total loop, btndel and
                 ' the cell painting use to tell headers from products.
-                dgvOrdenes.Rows.Add(0, "", "", "", nombrecategoria, "", cell, "0", grupoActual)
+                dgvOrdenes.Rows.Add(0, "", "", "", nombrecategoria, "", btnNota, "0", grupoActual)
                 dgvOrdenes.Rows(dgvOrdenes.Rows.Count - 1).ReadOnly = True
             End If
-            dgvOrdenes.Rows.Add(idproducto, cantidad, unidadProducto, nombreproducto, Precio, "", cell, grupoActual, grupoActual)
+            dgvOrdenes.Rows.Add(idproducto, cantidad, unidadProducto, nombreproducto, Precio, "", btnNota, grupoActual, grupoActual)
             ' On an empty grid the loop never ran and TotalSinDescuento is 0, so the total is just
             ' this line's price.
             txtTotal.Text = TotalSinDescuento + Precio
@@ -114,7 +109,7 @@ Partial Public Class Ingresos
     End Sub
 
     Private Sub btndel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndel.Click
-        Dim oferta As Double
+        Dim montoBaja As Double
         Dim dt As New DataTable
 
         If dgvOrdenes.CurrentRow Is Nothing Then
@@ -130,13 +125,13 @@ Partial Public Class Ingresos
 
                 ' Unit price is recovered as line total / quantity. Example: 4500 / 3 = 1500,
                 ' leaving quantity 2 and 3000 on the line. Below one unit (0.5 kg) the rest goes.
-                Dim opadd As Double = dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value / dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value
+                Dim precioUnitario As Double = dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value / dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value
                 Dim baja As Double = Math.Min(1, CDbl(dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value))
-                oferta = opadd * baja
-                txtTotal.Text = Double.Parse(txtTotal.Text) - oferta
+                montoBaja = precioUnitario * baja
+                txtTotal.Text = Double.Parse(txtTotal.Text) - montoBaja
 
                 dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value = dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value - baja
-                dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value = dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value - oferta
+                dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value = dgvOrdenes.Item(4, dgvOrdenes.CurrentRow.Index).Value - montoBaja
                 ' The row goes away only when its quantity reaches exactly 0.
                 If dgvOrdenes.Item(1, dgvOrdenes.CurrentRow.Index).Value = 0 Then
                     dgvOrdenes.Rows.RemoveAt(dgvOrdenes.CurrentRow.Index)
@@ -464,12 +459,12 @@ Partial Public Class Ingresos
     End Sub
 
     Private Sub dgvOrdenes_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvOrdenes.CellContentClick
-        Dim indexq As Integer = e.ColumnIndex 'index of button column 
+        Dim indexcol As Integer = e.ColumnIndex 'index of button column 
         Dim indexrow As Integer = e.RowIndex
 
         ' Column 6 is the "Nota" button column. The note form gets the row index, service name and
         ' current note of that row.
-        If indexq = 6 Then
+        If indexcol = 6 Then
 
             Try
 

@@ -19,7 +19,7 @@ Partial Public Class Ingresos
         If CheckBox1.Checked = True Then
 
             If txtTotalAbono.Text <> "" Then
-                If (Double.Parse(txtTotalAbono.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)) <= (Double.Parse(Me.lblTotalPagar.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)) Then
+                If (Double.Parse(txtTotalAbono.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)) <= (Double.Parse(Me.lblTotalPagar.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)) Then
                     Dim montoabono As Double
 
                     ' A deposit counts as full payment ("PAGO") when nothing remains or it equals
@@ -67,8 +67,8 @@ Partial Public Class Ingresos
             concepto = "PAGO"
             lblid.Text = ingresaorden()
             If lblid.Text = "0" Then Return
-            objOrden.modificaOrdenCobrar(lblid.Text, descuento, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), mp, "PAGO", 0)
-            objOrden.abonoOrden(lblid.Text, Double.Parse(lblTotalPagar.Text.ToString.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), mp)
+            objOrden.modificaOrdenCobrar(lblid.Text, descuento, Double.Parse(lblTotalPagar.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), mp, "PAGO", 0)
+            objOrden.abonoOrden(lblid.Text, Double.Parse(lblTotalPagar.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), mp)
             ' Only the full-payment branch sends the order to the remote server or emails the
             ' customer.
             If SENDREMOTE Then
@@ -222,9 +222,7 @@ Partial Public Class Ingresos
     ''' Rounds through a formatted string to two decimals. Example: 3.14159 gives 3.14.
     ''' </summary>
     Public Function dosDecimales(ByVal numero As Double) As Double
-        Dim cad As Double
-        cad = FormatNumber(numero, 2)
-        Return cad
+        Return FormatNumber(numero, 2)
     End Function
 
     Private Sub txtPagaCon_GotFocus(sender As Object, e As EventArgs) Handles txtPagaCon.GotFocus

@@ -63,7 +63,7 @@ Public Class clsClientes
         Dim dt As DataTable = New DataTable()
         _query = "select IDCliente,case when Rut is null then '' else Rut end as Identificacion,Nombre,case when Ciudad is null then '' else Ciudad  end  as Ciudad,Telefono,case when Direccion is null then '' else Direccion end  as Direccion FROM clientes where Rut=@identifica"
         Dim da As SqlCeDataAdapter = New SqlCeDataAdapter(_query, oBcn._cnn)
-        da.SelectCommand.Parameters.AddWithValue("@identifica", Convert.ToString(identifica))
+        da.SelectCommand.Parameters.AddWithValue("@identifica", identifica)
         da.Fill(dt)
         Return dt
     End Function
@@ -72,7 +72,7 @@ Public Class clsClientes
         Dim dt As DataTable = New DataTable()
         _query = "select IDCliente,case when Rut is null then '' else Rut end as Identificacion,Nombre,case when Ciudad is null then '' else Ciudad  end  as Ciudad,Telefono,case when Direccion is null then '' else Direccion end  as Direccion FROM clientes where Telefono=@telefono"
         Dim da As SqlCeDataAdapter = New SqlCeDataAdapter(_query, oBcn._cnn)
-        da.SelectCommand.Parameters.AddWithValue("@telefono", Convert.ToString(telefono))
+        da.SelectCommand.Parameters.AddWithValue("@telefono", telefono)
         da.Fill(dt)
         Return dt
     End Function
@@ -85,7 +85,7 @@ Public Class clsClientes
         Dim dt As DataTable = New DataTable()
         _query = "select IDCliente,case when Rut is null then '' else Rut end as Identificacion,Nombre,case when Ciudad is null then '' else Ciudad  end  as Ciudad,Telefono,case when Direccion is null then '' else Direccion end  as Direccion FROM clientes where Nombre=@nombre"
         Dim da As SqlCeDataAdapter = New SqlCeDataAdapter(_query, oBcn._cnn)
-        da.SelectCommand.Parameters.AddWithValue("@nombre", Convert.ToString(nombre))
+        da.SelectCommand.Parameters.AddWithValue("@nombre", nombre)
         da.Fill(dt)
         Return dt
     End Function
@@ -97,8 +97,8 @@ Public Class clsClientes
         Dim dt As DataTable = New DataTable()
         _query = "select IDCliente,case when Rut is null then '' else Rut end as Identificacion,Nombre,case when Ciudad is null then '' else Ciudad  end  as Ciudad,Telefono,case when Direccion is null then '' else Direccion end  as Direccion FROM clientes where Telefono=@telefono and Nombre=@nombre"
         Dim da As SqlCeDataAdapter = New SqlCeDataAdapter(_query, oBcn._cnn)
-        da.SelectCommand.Parameters.AddWithValue("@telefono", Convert.ToString(telefono))
-        da.SelectCommand.Parameters.AddWithValue("@nombre", Convert.ToString(nombre))
+        da.SelectCommand.Parameters.AddWithValue("@telefono", telefono)
+        da.SelectCommand.Parameters.AddWithValue("@nombre", nombre)
         da.Fill(dt)
         Return dt
     End Function
@@ -158,7 +158,7 @@ Public Class clsClientes
     Public Function eliminarCliente(ByVal id As String) As Boolean
         _query = "delete from clientes  where IDCliente=@id"
         Dim cmd As SqlCeCommand = New SqlCeCommand(_query, oBcn._cnn())
-        cmd.Parameters.AddWithValue("@id", Convert.ToString(id))
+        cmd.Parameters.AddWithValue("@id", id)
         Try
             If oBcn._cnn().State = ConnectionState.Closed Then
                 oBcn._cnn().Open()

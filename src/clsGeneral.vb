@@ -264,9 +264,7 @@ Public Class clsGeneral
     End Function
     Public Function dosDecimales(ByVal numero As Double) As String
         Dim dob As Double = FormatNumber(numero, 2)
-        Dim str As String = dob.ToString
-        Dim st As String = str.Replace(",", ".")
-        Return st
+        Return dob.ToString.Replace(",", ".")
     End Function
     Public Function retiraDineroCaja(ByVal dinero As Double, ByVal anotacion As String) As Boolean
         Dim newdinero As String = dosDecimales(dinero)
@@ -537,29 +535,29 @@ Public Class clsGeneral
             Dim titulo As String = ""
 
             Dim ctn As String = ""
-            Dim edc As String
-            Dim date1 As New DataTable
-            date1 = obj.getClienteByOperacion(idoperacion)
-            If date1.Rows.Count > 0 Then
-                email = date1.Rows(0)("Email")
-                nombre = date1.Rows(0)("Nombre")
+            Dim califica As String
+            Dim dtCliente As New DataTable
+            dtCliente = obj.getClienteByOperacion(idoperacion)
+            If dtCliente.Rows.Count > 0 Then
+                email = dtCliente.Rows(0)("Email")
+                nombre = dtCliente.Rows(0)("Nombre")
             End If
             If email <> "" Then
-                Dim califica As String = "Contáctate con nosotros respondiendo este correo o directamente <a href='https://api.whatsapp.com/send?phone=" + ModuleGeneral.WSPUSER + "'>aquí</a>"
+                Dim despedida As String = "Contáctate con nosotros respondiendo este correo o directamente <a href='https://api.whatsapp.com/send?phone=" + ModuleGeneral.WSPUSER + "'>aquí</a>"
                 ctn = ctn & "Hola " & nombre & ",<br>La orden de trabajo N° " & idoperacion & ","
                 If estadoorden = "Listo" Then
                     ctn = ctn & " se encuentra lista para retirar.<br>Que tengas un buen día!!"
+                    despedida = ""
                     califica = ""
-                    edc = ""
                     titulo = " lista"
                 Else
                     ctn = ctn & " se encuentra con observaciones "
-                    edc = ""
+                    califica = ""
                     titulo = " con observaciones"
                 End If
 
 
-                If sendEmail(ModuleGeneral.SERVERSMPT, Val(ModuleGeneral.PORTEMAIL), ModuleGeneral.ENCRIPTEMAIL, ModuleGeneral.EMAILUSER, ModuleGeneral.CONTRAUSER, "Notificación orden" & titulo, "", email, ctn, califica, edc, "") = True Then
+                If sendEmail(ModuleGeneral.SERVERSMPT, Val(ModuleGeneral.PORTEMAIL), ModuleGeneral.ENCRIPTEMAIL, ModuleGeneral.EMAILUSER, ModuleGeneral.CONTRAUSER, "Notificación orden" & titulo, "", email, ctn, despedida, califica, "") = True Then
                     MessageBox.Show("Guardado y envio de email correcto")
                 Else
                     MessageBox.Show("Guardado pero no se pudo enviar email, verifique conexion a internet y email ", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -609,15 +607,13 @@ Public Class clsGeneral
                     Dim reader As New StreamReader(response.GetResponseStream())
                     responseData = reader.ReadToEnd
                     response.Close()
-                    Dim json As New JsonHelper()
+                    Dim respuesta As NResponse = JsonHelper.JsonDeserialize(Of NResponse)(responseData)
 
-                    Dim _nobj As NResponse = JsonHelper.JsonDeserialize(Of NResponse)(responseData)
-
-                    mensaje = _nobj.message
-                    If _nobj.code = 201 Then
+                    mensaje = respuesta.message
+                    If respuesta.code = 201 Then
                         Return True
                     Else
-                        MessageBox.Show(_nobj.message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(respuesta.message, "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Return False
                     End If
                 Catch ex As Exception

@@ -254,7 +254,7 @@ Public Class clsOperarios
 
     End Function
 
-    Function eliminarOperacionCategoriaBono(ByVal id As String) As Boolean
+    Function eliminarOperarioCategoriaBono(ByVal id As String) As Boolean
         _query = "delete from operario_categoria_bono  where IDOpCategoriaBono=@id"
         Dim cmd As New SqlServerCe.SqlCeCommand(_query, oBcn._cnn)
         cmd.Parameters.AddWithValue("@id", If(id, ""))

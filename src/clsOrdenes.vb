@@ -11,7 +11,6 @@ Public Class clsOrdenes
 
     Public Function insertaOperacionPrenda(ByVal idcliente As Integer, ByVal idusuario As Integer, ByVal total As Double, ByVal ticket As String, ByVal abono As Double, ByVal saldo As Double, ByVal medioPago As String, ByVal fechaentrega As String, ByVal comentario As String, ByVal frmFrom As Ingresos) As Integer
 
-        Dim lcStParam As New SqlCeCommand()
         Dim IDOperacion As Integer = 0
         _idOperacion = 0
 
@@ -80,7 +79,7 @@ Public Class clsOrdenes
 
 
                     Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
-                    cmd.Parameters.AddWithValue("@comentario", CStr(grilla(5, i).Value & ""))
+                    cmd.Parameters.AddWithValue("@comentario", grilla(5, i).Value & "")
                     If cmd.ExecuteNonQuery < 1 Then
                         resultado = False
                     End If
@@ -174,9 +173,7 @@ Public Class clsOrdenes
     Public Function dosDecimales(ByVal numero As Double) As String
         Dim decimales As Double
         decimales = FormatNumber(numero, 2)
-        Dim q As String = decimales.ToString.Replace(",", ".")
-
-        Return q
+        Return decimales.ToString.Replace(",", ".")
     End Function
 
     Public Function getIngresosxId(ByVal idoperacion As Integer) As DataTable
@@ -665,7 +662,6 @@ Public Class clsOrdenes
 
         If eliminaOperacionDetalle(operacion) = True Then
             Try
-                eliminaOperacionDetalle(operacion)
                 If oBcn._cnn.State = ConnectionState.Closed Then
                     oBcn._cnn.Open()
                 End If

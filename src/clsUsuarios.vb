@@ -170,7 +170,7 @@ Public Class clsUsuarios
 
     Function modificaUsuario(objUsuario As clsUsuarios) As Boolean
 
-        _query = "UPDATE usuarios SET IDPerfil='" & CStr(objUsuario._idperfil) & "',Nombre=@nombre,Activo=" & CStr(objUsuario._activo) & " WHERE IDUsuario=" & CStr(objUsuario._idusuario)
+        _query = "UPDATE usuarios SET IDPerfil='" & objUsuario._idperfil & "',Nombre=@nombre,Activo=" & objUsuario._activo & " WHERE IDUsuario=" & objUsuario._idusuario
         Dim cmd As SqlCeCommand = New SqlCeCommand(_query, oBcn._cnn)
         cmd.Parameters.AddWithValue("@nombre", If(objUsuario._nombre, ""))
         Dim resp As Boolean

@@ -75,27 +75,27 @@ Public Class frmCobrar
         If CheckBox1.Checked = True Then
             ' Commas become dots before parsing. A deposit is accepted only if it does not exceed
             ' the discounted total.
-            If txtTotalAbono.Text <> "" AndAlso Double.Parse(txtTotalAbono.Text.ToString().Replace(",", "."), Globalization.CultureInfo.InvariantCulture) <= Double.Parse(lblTotalPagar.Text.ToString().Replace(",", "."), Globalization.CultureInfo.InvariantCulture) Then
-                Dim imprimirtotalabono As Double
+            If txtTotalAbono.Text <> "" AndAlso Double.Parse(txtTotalAbono.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture) <= Double.Parse(lblTotalPagar.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture) Then
+                Dim montoabono As Double
                 ' A deposit that clears the order still counts as PAGO. That happens when nothing
                 ' remains (e.g. 8500 total, 8500 deposit, restante "0") or when it equals the
                 ' pending balance.
                 If lblrestante.Text = "0" And txtTotalAbono.Text <> "" Then
                     concepto = "PAGO"
-                    imprimirtotalabono = txtTotalAbono.Text
+                    montoabono = txtTotalAbono.Text
                 ElseIf txtTotalAbono.Text <> "" And txtTotalAbono.Text = lblsaldo.Text Then
                     concepto = "PAGO"
-                    imprimirtotalabono = txtTotalAbono.Text
+                    montoabono = txtTotalAbono.Text
                 Else
                     concepto = "ABONO"
-                    imprimirtotalabono = txtTotalAbono.Text
+                    montoabono = txtTotalAbono.Text
                 End If
 
 
                 ' The order is updated before the deposit is recorded, and both use the same
                 ' method code.
-                objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, concepto, imprimirtotalabono, fechaPago)
-                objOrden.abonoOrden(lblid.Text, imprimirtotalabono, mp)
+                objOrden.modificaOrdenCobrar(lblid.Text, porcdcto, lblTotalPagar.Text, mp, concepto, montoabono, fechaPago)
+                objOrden.abonoOrden(lblid.Text, montoabono, mp)
                 If chknoimprime.Checked = False Then
                     frmPrincipal.imprimir(1, lblid.Text, Me, cantImp, concepto, txtTotalAbono.Text, "", "", False)
                 End If
@@ -141,9 +141,6 @@ Public Class frmCobrar
             Me.Close()
             Ingresos.blanqueatodo()
         End If
-        actualiza()
-        Me.Close()
-        Ingresos.blanqueatodo()
     End Sub
 
     Private Sub btnEfectivo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEfectivo.Click
@@ -222,11 +219,9 @@ Public Class frmCobrar
     ''' (15.456 gives 15.46, 4010.00 gives 4010), and decimal commas become dots.
     ''' </summary>
     Function dosDecimales(ByVal numero As Double) As String
-        Dim variable As Double
-        variable = FormatNumber(numero, 2)
-        Dim returnValue As String
-        returnValue = variable.ToString().Replace(",", ".")
-        Return returnValue
+        Dim redondeado As Double
+        redondeado = FormatNumber(numero, 2)
+        Return redondeado.ToString().Replace(",", ".")
     End Function
     Private Sub actualiza()
         ' The list is refreshed only when that form is open. Its filter fields choose between the

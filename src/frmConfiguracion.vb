@@ -143,7 +143,7 @@ Public Class frmConfiguracion
         CANTIMPENTRADA = 0
         CANTIMPSALIDA = 0
         Dim sensal, siing As Integer
-        Dim simbardcond As Integer
+        Dim simimpcodigobarra As Integer
         Dim simetiq As Integer
 
         Dim simimpcondiciones As Integer
@@ -172,7 +172,7 @@ Public Class frmConfiguracion
         End If
 
         If rdbSiCodigoBarra.Checked = True Then
-            simbardcond = 1
+            simimpcodigobarra = 1
             IMPCODIGOBARRA = True
         Else
             IMPCODIGOBARRA = False
@@ -192,7 +192,7 @@ Public Class frmConfiguracion
         objGeneral.updateDatosConfiguracion(7, "Imp Etiqueta", simetiq, "")
 
         objGeneral.updateDatosConfiguracion(10, "Imp Condiciones", simimpcondiciones, "")
-        objGeneral.updateDatosConfiguracion(11, "Imp Codigo Barra", simbardcond, "")
+        objGeneral.updateDatosConfiguracion(11, "Imp Codigo Barra", simimpcodigobarra, "")
         objGeneral.updateDatosConfiguracion(12, "Imp Logo", simimplogo, "")
 
         MessageBox.Show("Operación correcta", "Sistema", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -25,7 +25,7 @@ Partial Class frmListaIngresos
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmListaIngresos))
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.frmAsignarTrabajo = New System.Windows.Forms.Button()
+        Me.btnAsignarTrabajo = New System.Windows.Forms.Button()
         Me.btnExportar = New System.Windows.Forms.Button()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.btnfiltro1 = New System.Windows.Forms.Button()
@@ -44,7 +44,7 @@ Partial Class frmListaIngresos
         Me.cbotpofecha = New System.Windows.Forms.ComboBox()
         Me.btnfiltro2 = New System.Windows.Forms.Button()
         Me.cboEstado = New System.Windows.Forms.ComboBox()
-        Me.Ladsdf = New System.Windows.Forms.Label()
+        Me.lblEstado = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.dteFechaHasta = New System.Windows.Forms.DateTimePicker()
         Me.Label10 = New System.Windows.Forms.Label()
@@ -75,7 +75,7 @@ Partial Class frmListaIngresos
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.Color.GhostWhite
-        Me.Panel1.Controls.Add(Me.frmAsignarTrabajo)
+        Me.Panel1.Controls.Add(Me.btnAsignarTrabajo)
         Me.Panel1.Controls.Add(Me.btnExportar)
         Me.Panel1.Controls.Add(Me.GroupBox2)
         Me.Panel1.Controls.Add(Me.dgvIngresos)
@@ -92,20 +92,20 @@ Partial Class frmListaIngresos
         Me.Panel1.Size = New System.Drawing.Size(1910, 1238)
         Me.Panel1.TabIndex = 11
         '
-        'frmAsignarTrabajo
+        'btnAsignarTrabajo
         '
-        Me.frmAsignarTrabajo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.frmAsignarTrabajo.Font = New System.Drawing.Font("Cambria", 12.0!, System.Drawing.FontStyle.Bold)
-        Me.frmAsignarTrabajo.ForeColor = System.Drawing.SystemColors.MenuHighlight
-        Me.frmAsignarTrabajo.Image = My.Resources.Resources.user
-        Me.frmAsignarTrabajo.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.frmAsignarTrabajo.Location = New System.Drawing.Point(1656, 19)
-        Me.frmAsignarTrabajo.Margin = New System.Windows.Forms.Padding(6)
-        Me.frmAsignarTrabajo.Name = "frmAsignarTrabajo"
-        Me.frmAsignarTrabajo.Size = New System.Drawing.Size(242, 96)
-        Me.frmAsignarTrabajo.TabIndex = 51
-        Me.frmAsignarTrabajo.Text = "ASIGNAR TRAB."
-        Me.frmAsignarTrabajo.UseVisualStyleBackColor = True
+        Me.btnAsignarTrabajo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.btnAsignarTrabajo.Font = New System.Drawing.Font("Cambria", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.btnAsignarTrabajo.ForeColor = System.Drawing.SystemColors.MenuHighlight
+        Me.btnAsignarTrabajo.Image = My.Resources.Resources.user
+        Me.btnAsignarTrabajo.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAsignarTrabajo.Location = New System.Drawing.Point(1656, 19)
+        Me.btnAsignarTrabajo.Margin = New System.Windows.Forms.Padding(6)
+        Me.btnAsignarTrabajo.Name = "btnAsignarTrabajo"
+        Me.btnAsignarTrabajo.Size = New System.Drawing.Size(242, 96)
+        Me.btnAsignarTrabajo.TabIndex = 51
+        Me.btnAsignarTrabajo.Text = "ASIGNAR TRAB."
+        Me.btnAsignarTrabajo.UseVisualStyleBackColor = True
         '
         'btnExportar
         '
@@ -290,7 +290,7 @@ Partial Class frmListaIngresos
         Me.GroupBox1.Controls.Add(Me.cbotpofecha)
         Me.GroupBox1.Controls.Add(Me.btnfiltro2)
         Me.GroupBox1.Controls.Add(Me.cboEstado)
-        Me.GroupBox1.Controls.Add(Me.Ladsdf)
+        Me.GroupBox1.Controls.Add(Me.lblEstado)
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.dteFechaHasta)
         Me.GroupBox1.Controls.Add(Me.Label10)
@@ -352,17 +352,17 @@ Partial Class frmListaIngresos
         Me.cboEstado.Size = New System.Drawing.Size(286, 45)
         Me.cboEstado.TabIndex = 31
         '
-        'Ladsdf
+        'lblEstado
         '
-        Me.Ladsdf.AutoSize = True
-        Me.Ladsdf.Font = New System.Drawing.Font("Cambria", 12.0!, System.Drawing.FontStyle.Bold)
-        Me.Ladsdf.ForeColor = System.Drawing.SystemColors.MenuHighlight
-        Me.Ladsdf.Location = New System.Drawing.Point(12, 52)
-        Me.Ladsdf.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
-        Me.Ladsdf.Name = "Ladsdf"
-        Me.Ladsdf.Size = New System.Drawing.Size(116, 37)
-        Me.Ladsdf.TabIndex = 30
-        Me.Ladsdf.Text = "Estado"
+        Me.lblEstado.AutoSize = True
+        Me.lblEstado.Font = New System.Drawing.Font("Cambria", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.lblEstado.ForeColor = System.Drawing.SystemColors.MenuHighlight
+        Me.lblEstado.Location = New System.Drawing.Point(12, 52)
+        Me.lblEstado.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.lblEstado.Name = "lblEstado"
+        Me.lblEstado.Size = New System.Drawing.Size(116, 37)
+        Me.lblEstado.TabIndex = 30
+        Me.lblEstado.Text = "Estado"
         '
         'Label3
         '
@@ -596,7 +596,7 @@ Partial Class frmListaIngresos
     Friend WithEvents txttelefono As System.Windows.Forms.TextBox
     Friend WithEvents txtidentifica As System.Windows.Forms.TextBox
     Friend WithEvents cboEstado As System.Windows.Forms.ComboBox
-    Friend WithEvents Ladsdf As System.Windows.Forms.Label
+    Friend WithEvents lblEstado As System.Windows.Forms.Label
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents PagarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CambiarEstadoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -609,7 +609,7 @@ Partial Class frmListaIngresos
     Friend WithEvents cbotpofecha As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents ImprimirArtículoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents frmAsignarTrabajo As System.Windows.Forms.Button
+    Friend WithEvents btnAsignarTrabajo As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents txtTicket As System.Windows.Forms.TextBox
     Friend WithEvents PagarEnNuevaFechaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

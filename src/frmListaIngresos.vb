@@ -192,7 +192,7 @@ Public Class frmListaIngresos
     Public Sub cargaDetalle(idorden)
         Try
             Dim dtIngresos, dtFinal As New DataTable
-            Dim comentarioGrupo, operario, detalle As String
+            Dim operario, detalle As String
             dtIngresos = objOrden.getIngresosDetalle(idorden)
             dtFinal.Columns.Add("Familia", GetType(String))
             dtFinal.Columns.Add("Producto/Servicio", GetType(String))
@@ -343,7 +343,7 @@ Public Class frmListaIngresos
         Dim dtDatos As New DataTable
         If fieldname = "op.IDOperacion" Then
             Dim campofiltro As String = ""
-            Dim ticketend As String = txtNroDoc.Text.ToString
+            Dim ticketend As String = txtNroDoc.Text
             Dim campo As String()
             campo = ticketend.Split("N"c)
 
@@ -524,7 +524,6 @@ Public Class frmListaIngresos
                 oWB = oXL.Workbooks.Add()
                 oSheet = oWB.Worksheets(1)
                 Dim dtExportar As New DataTable
-                Dim campoEstado As String
                 Dim date_a, date_b As String
                 date_a = dteFechaDesde.Value.ToString("yyyy-MM-dd 00:00:00")
                 date_b = dteFechaHasta.Value.ToString("yyyy-MM-dd 23:59:59")
@@ -682,7 +681,6 @@ Public Class frmListaIngresos
                 oWB = oXL.Workbooks.Add()
                 oSheet = oWB.Worksheets(1)
                 Dim dtExportar As New DataTable
-                Dim campoEstado As String
                 Dim date_a, date_b As String
                 date_a = dteFechaDesde.Value.ToString("yyyy-MM-dd 00:00:00")
                 date_b = dteFechaHasta.Value.ToString("yyyy-MM-dd 23:59:59")
@@ -790,37 +788,37 @@ Public Class frmListaIngresos
 
     Public Function getRows(ByVal dtDatos As DataTable, ByVal concepto As String, ByVal mediopago As String) As Integer
         Dim cant As Double
-        Dim cat, catAux, ListadoP, producto, Pov, unidad, pricetotal_int As String
+        Dim catAux, ListadoP, producto, catActual, unidad As String
         Dim varDescuento As Double
         Dim precio As Double
         Dim contador As Integer = 0
         Dim ii As Integer = 1
         Dim ii2 As Integer = 2
         Dim idgrupo As String
-        Dim x, y As Integer
-        Dim total_varD As String = ""
+        Dim x As Integer
+        Dim grupoAux As String = ""
         catAux = ""
         For x = 0 To dtDatos.Rows.Count - 1
             precio = dtDatos.Rows(0).Item("TotalSDcto").ToString()
             varDescuento = dtDatos.Rows(0).Item("Descuento %").ToString()
-            pov = dtDatos.Rows(x).Item("Categoria").ToString().ToUpper
+            catActual = dtDatos.Rows(x).Item("Categoria").ToString().ToUpper
             Dim comentarioaux As String = dtDatos.Rows(x).Item("Comentario2").ToString()
             idgrupo = dtDatos.Rows(x).Item("Grupo").ToString
-            If pov <> catAux Then
+            If catActual <> catAux Then
                 contador = contador + 1
-                catAux = pov
+                catAux = catActual
 
             End If
             Dim Sub_p As String = dtDatos.Rows(x).Item("Subcategoria").ToString().ToUpper
 
-            If idgrupo <> total_varD Then
+            If idgrupo <> grupoAux Then
                 contador = contador + 1
                 Dim detalle = objOrden.getComentarioGrupo(dtDatos.Rows(x).Item("IDOperacion"), idgrupo)
                 If detalle <> "" Then
                     contador = contador + 1
                 End If
 
-                total_varD = idgrupo
+                grupoAux = idgrupo
 
 
             End If
@@ -948,7 +946,6 @@ Public Class frmListaIngresos
                 oWB = oXL.Workbooks.Add()
                 oSheet = oWB.Worksheets(1)
                 Dim dtExportar As New DataTable
-                Dim campoEstado As String
                 Dim date_a, date_b As String
                 date_a = dteFechaDesde.Value.ToString("yyyy-MM-dd 00:00:00")
                 date_b = dteFechaHasta.Value.ToString("yyyy-MM-dd 23:59:59")
@@ -1046,7 +1043,7 @@ Public Class frmListaIngresos
         frmPrincipal.imprimir(1, dgvIngresos.Item(0, dgvIngresos.CurrentRow.Index).Value, Me, CANTIMPENTRADA, "FAMILIAS", 0, fechagrabar, horagrabar, True)
     End Sub
 
-    Private Sub frmAsignarTrabajo_Click(sender As System.Object, e As System.EventArgs) Handles frmAsignarTrabajo.Click
+    Private Sub btnAsignarTrabajo_Click(sender As System.Object, e As System.EventArgs) Handles btnAsignarTrabajo.Click
         frmAsignacionTrabajo.Show()
         frmAsignacionTrabajo.Focus()
     End Sub

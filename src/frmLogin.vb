@@ -23,8 +23,7 @@ Public Class frmLogin
         ' CARACTMAL and CARACTREPL are character codes: 44 is ',' and 46 is '.'. With a "."
         ' separator, comma is the code to replace and period the replacement. Any other separator
         ' swaps them.
-        Dim sep As String = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        SEPARATORDEC = sep
+        SEPARATORDEC = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         If SEPARATORDEC.Equals(".") Then
             CARACTMAL = 44
             CARACTREPL = 46

@@ -188,7 +188,7 @@ Public Class frmPorcentajeBonos
         If txtIDPorcentajeBono.Text <> "0" Then
             ' Answering No leaves the record untouched.
             If MessageBox.Show("Está seguro de eliminar " + txtIDPorcentajeBono.Text + " ?", "Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then Exit Sub
-            If objOperarios.eliminarOperacionCategoriaBono(txtIDPorcentajeBono.Text) Then
+            If objOperarios.eliminarOperarioCategoriaBono(txtIDPorcentajeBono.Text) Then
                 MessageBox.Show("Eliminado correctamente", "Sistema")
                 grilla()
             Else

@@ -15,14 +15,14 @@ Public Class frmVerIngresosFiltro
         If Me.dgvIngresos.CurrentRow Is Nothing Then Exit Sub
 
         Try
-            Dim intIDConsumo As Integer = CInt(Me.dgvIngresos.Item(0, dgvIngresos.CurrentRow.Index).Value)
+            Dim idorden As Integer = CInt(Me.dgvIngresos.Item(0, dgvIngresos.CurrentRow.Index).Value)
 
 
             Dim tbDetalleOrden As New DataTable
             Dim tbDetalle As New DataTable
 
 
-            tbDetalleOrden = objOrden.getIngresosDetalle(intIDConsumo)
+            tbDetalleOrden = objOrden.getIngresosDetalle(idorden)
 
             tbDetalle.Columns.Add("Familia", GetType(System.String))
             tbDetalle.Columns.Add("Producto/Servicio", GetType(System.String))
@@ -43,7 +43,7 @@ Public Class frmVerIngresosFiltro
 
             Dim arrfilasgrupos As New ArrayList()
 
-            Dim intOperario As String
+            Dim operario As String
 
             For i = 0 To tbDetalleOrden.Rows.Count - 1
 
@@ -72,7 +72,7 @@ Public Class frmVerIngresosFiltro
                 ' 3}.
                 fila = fila + 1
 
-                intOperario = objOrden.getOperarioAsignadoCategoria(CInt(tbDetalleOrden.Rows(i)("IDOperacion")), CInt(tbDetalleOrden.Rows(i)("IDCategoria")), CInt(tbDetalleOrden.Rows(i)("IDProducto")))
+                operario = objOrden.getOperarioAsignadoCategoria(CInt(tbDetalleOrden.Rows(i)("IDOperacion")), CInt(tbDetalleOrden.Rows(i)("IDCategoria")), CInt(tbDetalleOrden.Rows(i)("IDProducto")))
 
                 tbDetalle.Rows.Add(tbDetalleOrden.Rows(i)("Familia"), _
                                    tbDetalleOrden.Rows(i)("Producto/Servicio"), _
@@ -82,7 +82,7 @@ Public Class frmVerIngresosFiltro
                                    tbDetalleOrden.Rows(i)("Subtotal"), _
                                    tbDetalleOrden.Rows(i)("IDOperacion"), _
                                    tbDetalleOrden.Rows(i)("IDProducto"), _
-                                   intOperario)
+                                   operario)
 
             Next
 

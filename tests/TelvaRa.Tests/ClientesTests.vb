@@ -45,7 +45,7 @@ Public Class ClientesTests
         f.Close()
     End Sub
 
-    ''' <summary>The issue's "done when": Agregar opens frmClientes, and what it stores is listed for picking.</summary>
+    ''' <summary>Agregar opens frmClientes, and what it stores is listed for picking.</summary>
     <Fact>
     Public Sub AgregarAbreClientesYElClienteSeListaParaElegir()
         Nueva()

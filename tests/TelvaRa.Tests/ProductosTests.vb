@@ -149,7 +149,7 @@ Public Class ProductosTests
         Orden(1, {1, 2, 3001}, {1, 4, 6002})
         Dim lista As New frmListaIngresos
         lista.Show()
-        lista.frmAsignarTrabajo.PerformClick()
+        lista.btnAsignarTrabajo.PerformClick()
         Dim a = Forms.frmAsignacionTrabajo
         Assert.True(a.Visible)
         a.txtbuscar.Text = "OT N1"
@@ -289,7 +289,7 @@ Public Class ProductosTests
         vendedor.dgvPorcentajes.CurrentCell = vendedor.dgvPorcentajes.Rows(0).Cells(1)
         Assert.False(vendedor.btnModificar.Enabled)
         vendedor.Close()
-        Assert.True(New clsOperarios().eliminarOperacionCategoriaBono(1))
+        Assert.True(New clsOperarios().eliminarOperarioCategoriaBono(1))
         IDPERFIL = 1
         Dim f As New frmPorcentajeBonos
         f.Show()
