@@ -429,7 +429,6 @@ Public Class clsGeneral
         End Try
     End Function
     Public Function limpiaOperaciones() As Boolean
-        Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         Try
             ejecutaQuery("delete from operacion_prenda_pago")
             ejecutaQuery("ALTER TABLE operacion_prenda_pago ALTER COLUMN ID IDENTITY (1, 1)")
@@ -511,7 +510,6 @@ Public Class clsGeneral
         Return dt
     End Function
     Public Function desactivaIdentity(ByVal table As String) As Boolean
-        Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         Try
             Return ejecutaQuery("SET IDENTITY_INSERT [" & table & "] ON; ")
         Catch ex As Exception
@@ -519,7 +517,6 @@ Public Class clsGeneral
         End Try
     End Function
     Public Function activaIdentity(ByVal table As String) As Boolean
-        Dim cmd As New SqlCeCommand(_query, oBcn._cnn)
         Try
             Return ejecutaQuery("SET IDENTITY_INSERT [" & table & "]  OFF; ")
         Catch ex As Exception

@@ -38,8 +38,8 @@ Public Class frmContabilizaTrabajo
             For i = 0 To dtDatos.Rows.Count - 1
                 idCata = dtDatos.Rows(i).Item("IDCategoria")
                 idsubcatac = dtDatos.Rows(i).Item("IDSubCategoria")
-                ' indiceCat indexes the current category node and indiceSubCat its current subcategory node; -1
-                ' marks that no row has been read yet.
+                ' indiceCat indexes the current category node and indiceSubCat its current
+                ' subcategory node; -1 marks that no row has been read yet.
                 If indiceSubCat = -1 Then
                     Me.TreeView1.Nodes.Add(newNode(dtDatos.Rows(i).Item("Categoria"), "C_" & dtDatos.Rows(i).Item("IDCategoria")))
                     idCatAnterior = idCata

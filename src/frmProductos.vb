@@ -155,7 +155,7 @@ Public Class frmProductos
         End Try
     End Sub
 
-    Private Sub txtprecioventa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValor.KeyPress
+    Private Sub txtValor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValor.KeyPress
         cursorventa = True
         If e.KeyChar = Chr(Keys.Enter) Then
             btnGuardar.Focus()
